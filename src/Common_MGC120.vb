@@ -1,6 +1,6 @@
 Imports System.IO.Ports
 Imports System.IO.File
-Imports NorleNix
+Imports SmartGen
 
 Module Common_MGC120
    Public Enum ReadPWResult
@@ -233,7 +233,7 @@ M10:
          ErrorFunNumFlag = False
          If RxdData(1) = &H84 Or RxdData(1) = &H0 Then
             ErrorFunNumFlag = True
-            Com_Hold = False
+            Common.Com_Hold = False
             Exit Function
          End If
       End If
@@ -304,9 +304,9 @@ ReadWriteErr:
    ''' </summary>
    Public Function Info(ByVal inftxt As ParaSet.info_Text) As String
       ' Any language other than the two Chinese ones falls back to English.
-      If Common.Language = Common._Language.简体中文 Then
+      If Common.Language = Common._Language.SimpChinese Then
          Return ParaSet.info_Text_C(inftxt)
-      ElseIf Common.Language = Common._Language.繁体中文 Then
+      ElseIf Common.Language = Common._Language.TradChinese Then
          Return ParaSet.info_Text_TW(inftxt)
       Else
          Return ParaSet.info_Text_E(inftxt)
@@ -318,9 +318,9 @@ ReadWriteErr:
    Public Sub AddComboItem(ByRef Combo As ComboBox, ByVal Str_C() As String, ByVal Str_TW() As String, ByVal Str_E() As String)
       ' Clearing first keeps a language switch from doubling the items.
       Combo.Items.Clear()
-      If Common.Language = Common._Language.简体中文 Then
+      If Common.Language = Common._Language.SimpChinese Then
          Combo.Items.AddRange(Str_C)
-      ElseIf Common.Language = Common._Language.繁体中文 Then
+      ElseIf Common.Language = Common._Language.TradChinese Then
          Combo.Items.AddRange(Str_TW)
       Else
          Combo.Items.AddRange(Str_E)

@@ -35,7 +35,7 @@ Module Define_MGC120
     ''' </summary>
     Public Com_Err As Boolean = True
     Public ComData_Err As Boolean = True
-    Public COM As New System.IO.Ports.SerialPort()
+    Public COM As System.IO.Ports.SerialPort = SmartGen.Common.COM
     Public ModAddr As Byte
     Public USB_Com As Boolean
     Public YzCode As Byte

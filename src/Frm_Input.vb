@@ -1,4 +1,4 @@
-Imports NorleNix.Common
+Imports SmartGen.Common
 Imports MGC120.Common_MGC120
 Imports UserControl
 
@@ -59,14 +59,14 @@ Public Class Frm_Input
     End Sub
     Sub Linguister()
         ' The Taiwan branch sets only three labels; the rest keep their current text.
-        If NorleNix.Common.Language = _Language.Chinese Then
+        If SmartGen.Common.Language = _Language.SimpChinese Then
             GroupBox6.Text = "输入口设置"
             CheckBox1.Text = "急停输入设置"
             CheckBox2.Text = "远程开机开关量输入"
             CheckBox3.Text = "油压开关量输入"
             EditConfig_6.CName = "输入口1延时"
             Label2.Text = "输入口1"
-        ElseIf NorleNix.Common.Language = _Language.Taiwan Then
+        ElseIf SmartGen.Common.Language = _Language.TradChinese Then
             GroupBox6.Text = "開關量輸入口設置"
             EditConfig_6.CName = "輸入口1延時"
             Label2.Text = "輸入口1"

@@ -64,7 +64,7 @@ Public Class Frm_Loads
         ' Set for every language, replacing the designer range that has no unit.
         EditConfig_16.CUnit = "/62.5mA"
         EditConfig_16.CRange = "(5-6000)/62.5mA"
-        If Language = _Language.SimpChin Then
+        If Language = _Language.SimpChinese Then
             EditConfig_14.CName = "电池电压过高阈值"
             EditConfig_15.CName = "电池电压过低阈值"
             EditConfig_16.CName = "电流互感器变比"
@@ -78,7 +78,7 @@ Public Class Frm_Loads
             EditConfig_3.CName = "满载C相电流"
             EditConfig_4.CName = "额定有功"
 
-        ElseIf Language = _Language.TradChin Then
+        ElseIf Language = _Language.TradChinese Then
             EditConfig_14.CName = "電池電壓過高閾值"
             EditConfig_15.CName = "電池電壓過低閾值"
             EditConfig_16.CName = "電流互感器變比"

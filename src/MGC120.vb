@@ -27,7 +27,7 @@ Public Class MGC120
     Public Overrides Sub LoadTree(ByRef TV As TreeView)
         TV.Nodes.Clear()
         Select Case Language
-            Case _Language.Chinese
+            Case _Language.SimpChinese
                 TV.Nodes.Add("Config", "模块配置")
                 With TV.Nodes("Config").Nodes
                     .Add("Module", "模块设置")
@@ -54,10 +54,11 @@ Public Class MGC120
 
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "累计数据")
+                    .Add("DataAdjust", "电压电流校准")
                 End With
 
 
-            Case _Language.ChineseTraditional
+            Case _Language.TradChinese
                 TV.Nodes.Add("Config", "模塊配置")
                 With TV.Nodes("Config").Nodes
                     .Add("Module", "模塊設置")
@@ -82,6 +83,7 @@ Public Class MGC120
 
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "累計數據")
+                    .Add("DataAdjust", "電壓電流校準")
                 End With
             ' Any language other than the two Chinese variants gets the English tree.
             Case Else
@@ -110,6 +112,7 @@ Public Class MGC120
 
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "Accumulation")
+                    .Add("DataAdjust", "Voltage/Current Calibrate")
                 End With
 
         End Select

@@ -1,0 +1,3 @@
+Public Class Frm_Electric
+    Inherits Form
+End Class

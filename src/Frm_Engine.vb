@@ -1,0 +1,3 @@
+Public Class Frm_Engine
+    Inherits Form
+End Class

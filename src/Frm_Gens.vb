@@ -1,0 +1,3 @@
+Public Class Frm_Gens
+    Inherits Form
+End Class

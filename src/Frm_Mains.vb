@@ -1,0 +1,3 @@
+Public Class Frm_Mains
+    Inherits Form
+End Class

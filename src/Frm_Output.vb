@@ -1,0 +1,3 @@
+Public Class Frm_Output
+    Inherits Form
+End Class

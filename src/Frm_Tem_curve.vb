@@ -1,0 +1,3 @@
+Public Class Frm_Tem_curve
+    Inherits Form
+End Class

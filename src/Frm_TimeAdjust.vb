@@ -1,0 +1,3 @@
+Public Class Frm_TimeAdjust
+    Inherits Form
+End Class

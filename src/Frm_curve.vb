@@ -1,0 +1,3 @@
+Public Class Frm_curve
+    Inherits Form
+End Class

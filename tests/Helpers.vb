@@ -1,0 +1,40 @@
+Imports System.Windows.Forms
+Imports MGC120
+
+Module Helpers
+    ''' <summary>Starts the main window once and opens the page of a tree key as a click on its node does.</summary>
+    Function OpenPage(ByVal key As String, Optional ByVal model As String = "MGC320") As Form
+        Dim main As FrmMain = Global.MGC120.My.MyProject.Forms.FrmMain
+        If Not main.Visible Then main.Show()
+        CurrentContr = New MGC120.MGC120(model)
+        CurrentContr.LoadTree(main.TreeView1)
+        main.TreeView1.SelectedNode = main.TreeView1.Nodes.Find(key, True)(0)
+        Return SmartGen.Common.fr
+    End Function
+
+    ''' <summary>A fresh controller stand-in on the USB path, the link open.</summary>
+    Function StandIn() As SmartGen.ModbusDevice
+        SmartGen.USB_HID.Device = New SmartGen.ModbusDevice(Nothing)
+        InitValue(2) = "USB"
+        OpenCom()
+        Return SmartGen.USB_HID.Device
+    End Function
+
+    ''' <summary>Runs action and closes each dialog it opens; gives back their type names and titles.</summary>
+    Function Answering(ByVal action As Action) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.Modal Then seen.Add(f.GetType().Name & ":" & f.Text) : f.Close() : Exit For
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+        End Try
+        Return seen
+    End Function
+End Module
