@@ -20,13 +20,20 @@ Module Helpers
         Return SmartGen.USB_HID.Device
     End Function
 
-    ''' <summary>Runs action and closes each dialog it opens; gives back their type names and titles.</summary>
-    Function Answering(ByVal action As Action) As List(Of String)
+    ''' <summary>
+    ''' Runs action; each modal dialog it opens goes to answer (which must close it), a message box
+    ''' is closed. Gives back the type names and titles of the dialogs.
+    ''' </summary>
+    Function Answering(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
-                                   If f.Modal Then seen.Add(f.GetType().Name & ":" & f.Text) : f.Close() : Exit For
+                                   If f.Modal AndAlso f.Visible Then
+                                       seen.Add(f.GetType().Name & ":" & f.Text)
+                                       If answer Is Nothing OrElse f.GetType().Name = "MessageBoxForm" Then f.Close() Else answer(f)
+                                       Exit For
+                                   End If
                                Next
                            End Sub
         t.Start()
