@@ -308,6 +308,7 @@ Public Class MGC120
 
             fr.Enabled = False
             fr.Enabled = True
+            ReadValueFlag = False
 
             Return True
         Catch ex As Exception
@@ -354,6 +355,10 @@ Public Class MGC120
             For CNT1 = 0 To BigConfig_2000.ConfigList.Count - 1
                 BigConfig_2000.ConfigList(CNT1).IndataValue = Val(Mid(tempStr, CNT1 * 5 + 11, 5))
             Next
+            ' The open page shows the converted values, so that SaveFile keeps them.
+            ReadValueFlag = True
+            fr.Enabled = False
+            fr.Enabled = True
             ' FileHead drops the last four characters, expected to be the extension. A name
             ' shorter than four characters makes Mid throw, and the Catch returns False.
             FileHead = Mid(Filename, 1, Filename.Length - 4)

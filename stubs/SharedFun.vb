@@ -24,10 +24,11 @@ Namespace Global.SmartGen
     End Module
 
     Public Module LanguageHelper
-        ''' <summary>Makes the culture of that name the UI culture and applies the form's resources for it.</summary>
+        ''' <summary>Makes the culture of that name the UI culture and applies the form's resources, where it has them, for it.</summary>
         Public Sub SetLanguage(ByVal name As String, ByVal frm As Form)
             Dim culture As New System.Globalization.CultureInfo(name)
             System.Threading.Thread.CurrentThread.CurrentUICulture = culture
+            If frm.GetType().Assembly.GetManifestResourceInfo(frm.GetType().FullName & ".resources") Is Nothing Then Return
             Dim res As New System.ComponentModel.ComponentResourceManager(frm.GetType())
             res.ApplyResources(frm, "$this", culture)
             Apply(res, frm.Controls, culture)

@@ -3,8 +3,14 @@ Imports MGC120
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
+<Collection("App")>
 Public Class FileTests
     Private ReadOnly Dir As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "mgc120-" & Guid.NewGuid().ToString("N"))).FullName
+
+    Public Sub New()
+        SmartGen.Common.fr.Close()
+        SmartGen.Common.fr = New Windows.Forms.Form
+    End Sub
 
     <Fact>
     Public Sub SaveThenLoadGivesBackAllThreeBlocks()
@@ -22,6 +28,7 @@ Public Class FileTests
         Assert.Equal(987, BigConfig_2000.ConfigList(Adjust.IB系数).IndataValue)
         Assert.Equal(345, BigConfig_1106.ConfigList(Config_1106.油压第3个点Y).IndataValue)
         Assert.True(IFWriteContrPassword)
+        IFWriteContrPassword = False
     End Sub
 
     <Fact>

@@ -45,3 +45,21 @@ Module Helpers
         Return seen
     End Function
 End Module
+
+''' <summary>
+''' Every test class is in this collection, so that at the end the forms are disposed and the
+''' leftover controls finalized while the display is still there (else Mono's unload fails).
+''' </summary>
+<Xunit.CollectionDefinition("App")>
+Public Class AppCollection
+    Implements Xunit.ICollectionFixture(Of AppCollection)
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            f.Dispose()
+        Next
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+    End Sub
+End Class

@@ -1,6 +1,7 @@
 Imports Xunit
 Imports MGC120
 
+<Collection("App")>
 Public Class LinkTests
     <Fact>
     Public Sub ReadConfigThenWriteConfigSendsOnlyChangedEntries()
