@@ -1,3 +1,90 @@
+Imports SmartGen
+Imports SmartGen.Common
+
 Public Class Frm_TimeAdjust
-    Inherits Form
+
+    Private Sub Frm_TimeAdjust_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Linguister()
+        ComCmd.ReadMonitorData = True
+        ' The boxes start at the last values read, so a write changes only what is edited.
+        EditConfig_1.CValue = Pair(Monitor.油机运行累计小时高位)
+        EditConfig_2.CValue = RealTimeData(Monitor.油机运行累计分钟)
+        EditConfig_3.CValue = RealTimeData(Monitor.油机运行累计秒种)
+        EditConfig_4.CValue = Pair(Monitor.累计开机次数高位)
+        EditConfig_5.CValue = Pair(Monitor.累计功率高位)
+        ShowData()
+        Timer1.Enabled = True
+    End Sub
+
+    Private Sub Frm_TimeAdjust_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Timer1.Enabled = False
+        ComCmd.ReadMonitorData = False
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        ShowData()
+    End Sub
+
+    ''' <summary>The 32-bit value of a high word and the low word after it.</summary>
+    Private Function Pair(ByVal high As Monitor) As Long
+        Return CLng(RealTimeData(high)) << 16 Or RealTimeData(high + 1)
+    End Function
+
+    Friend Sub ShowData()
+        ListView1.Items(0).SubItems(1).Text = Pair(Monitor.油机运行累计小时高位) & " h " & RealTimeData(Monitor.油机运行累计分钟) & " min " & RealTimeData(Monitor.油机运行累计秒种) & " s"
+        ListView1.Items(1).SubItems(1).Text = Pair(Monitor.累计开机次数高位)
+        ListView1.Items(2).SubItems(1).Text = Pair(Monitor.累计功率高位) & " kWh"
+    End Sub
+
+    ''' <summary>
+    ''' The eight registers from 油机运行累计小时高位 (42): hours high and low, minutes, seconds,
+    ''' starts high and low, energy high and low.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim h As Long = EditConfig_1.CValue, n As Long = EditConfig_4.CValue, w As Long = EditConfig_5.CValue
+        JZDataBuf = New Long() {h >> 16, h And &HFFFF, EditConfig_2.CValue, EditConfig_3.CValue, n >> 16, n And &HFFFF, w >> 16, w And &HFFFF}
+        ComCmd.WriteJZData = Addr_Monitor + Monitor.油机运行累计小时高位
+    End Sub
+
+    Private Sub Linguister()
+        Dim rows() As String
+        If Language = _Language.SimpChinese Then
+            rows = {"运行时间", "开机次数", "累计电能"}
+            GroupBox1.Text = "累计数据"
+            ColumnHeader1.Text = "名称"
+            ColumnHeader2.Text = "当前值"
+            EditConfig_1.CName = "运行小时"
+            EditConfig_2.CName = "运行分钟"
+            EditConfig_3.CName = "运行秒"
+            EditConfig_4.CName = "开机次数"
+            EditConfig_5.CName = "累计电能"
+            Button1.Text = "写入"
+        ElseIf Language = _Language.TradChinese Then
+            rows = {"運行時間", "開機次數", "累計電能"}
+            GroupBox1.Text = "累計數據"
+            ColumnHeader1.Text = "名稱"
+            ColumnHeader2.Text = "當前值"
+            EditConfig_1.CName = "運行小時"
+            EditConfig_2.CName = "運行分鐘"
+            EditConfig_3.CName = "運行秒"
+            EditConfig_4.CName = "開機次數"
+            EditConfig_5.CName = "累計電能"
+            Button1.Text = "寫入"
+        Else
+            rows = {"Run Time", "Starts", "Energy"}
+            GroupBox1.Text = "Accumulation"
+            ColumnHeader1.Text = "Item"
+            ColumnHeader2.Text = "Present"
+            EditConfig_1.CName = "Run Hours"
+            EditConfig_2.CName = "Run Minutes"
+            EditConfig_3.CName = "Run Seconds"
+            EditConfig_4.CName = "Starts"
+            EditConfig_5.CName = "Energy"
+            Button1.Text = "Write"
+        End If
+        ListView1.Items.Clear()
+        For Each s As String In rows
+            ListView1.Items.Add(s).SubItems.Add("")
+        Next
+    End Sub
 End Class
