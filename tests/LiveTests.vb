@@ -3,6 +3,7 @@ Imports MGC120
 Imports SmartGen
 Imports System.Windows.Forms
 
+<Collection("App")>
 Public Class LiveTests
     Implements IDisposable
     Private ReadOnly Lang As Common._Language = Common.Language

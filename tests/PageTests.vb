@@ -2,6 +2,7 @@ Imports System.Windows.Forms
 Imports Xunit
 Imports MGC120
 
+<Collection("App")>
 Public Class PageTests
     ' A page's EditConfig_n or ComboBoxn shows Config_1000 entry n.
     Private Shared Property Shown(ByVal f As Form, ByVal n As Integer) As Integer
