@@ -1,3 +1,3 @@
 Public Class Frm_curve
-    Inherits Form
+    Inherits Frm_Tem_curve
 End Class
