@@ -1,12 +1,8 @@
 Imports Xunit
 Imports MGC120
 
+<Collection("App")>
 Public Class CurveTests
-    ' Mono's unload finalizers fail on painted, undisposed windows (no summary then): dispose them first.
-    Shared Sub New()
-        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Global.MGC120.My.MyProject.Forms.FrmMain.Dispose()
-    End Sub
-
     Private Shared Function Cell(ByVal d As Frm_Tem_curve, ByVal row As Integer, ByVal col As Integer) As Integer
         Return CInt(d.DataGridView1.Rows(row).Cells(col).Value)
     End Function
