@@ -22,7 +22,7 @@ End Class
 Public Class BigConfig
     Public ConfigList As New List(Of Config)
     Public Name As String
-    Public Address As UInt16
+    Private Address As UInt16
 
     Public Sub New(ByVal Values() As UInt16, ByVal Addr As UInt16, ByVal Count As Integer, ByVal _Name As String)
         Name = _Name
