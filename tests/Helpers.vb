@@ -44,6 +44,18 @@ Module Helpers
         End Try
         Return seen
     End Function
+    ''' <summary>
+    ''' Calls Main_Cycle, answering its dialogs as Answering does, twelve times or until pending
+    ''' (where given) turns False.
+    ''' </summary>
+    Function Cycle(Optional ByVal pending As Func(Of Boolean) = Nothing, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
+        Return Answering(Sub()
+                             For i As Integer = 1 To 12
+                                 If pending IsNot Nothing AndAlso Not pending() Then Exit For
+                                 CurrentContr.Main_Cycle()
+                             Next
+                         End Sub, answer)
+    End Function
 End Module
 
 ''' <summary>

@@ -13,15 +13,6 @@ Public Class LiveTests
         Common.Language = Lang
     End Sub
 
-    ''' <summary>A handful of cycles: enough for every case of the cycle to run once.</summary>
-    Private Shared Sub Cycle()
-        Answering(Sub()
-                      For i As Integer = 1 To 9
-                          CurrentContr.Main_Cycle()
-                      Next
-                  End Sub)
-    End Sub
-
     Private Shared Function Page(Of T As Form)(ByVal key As String) As T
         Dim f As Form = Nothing
         Answering(Sub() f = OpenPage(key))

@@ -60,16 +60,6 @@ Public Class StartTests
         Global.MGC120.My.Settings.ModName = ""
     End Sub
 
-    ''' <summary>Calls Main_Cycle, answering its dialogs, until the request flag clears.</summary>
-    Private Function Cycle(ByVal pending As Func(Of Boolean), Optional ByVal answer As Action(Of Windows.Forms.Form) = Nothing) As List(Of String)
-        Return Answering(Sub()
-                             For i As Integer = 1 To 12
-                                 If Not pending() Then Exit For
-                                 CurrentContr.Main_Cycle()
-                             Next
-                         End Sub, answer)
-    End Function
-
     Private Sub PutText(ByVal dev As ModbusDevice, ByVal first As Integer, ByVal words As Integer, ByVal text As String)
         text = text.PadRight(words * 2)
         For i As Integer = 0 To words - 1
