@@ -517,8 +517,8 @@ ReadWriteErr:
             TempValue = 32770 Or TempValue = 32771) Then
             Return GetMonitorValue(TempValue)
          Else
-            ' Fahrenheit uses the signed value. Example: 25 gives "25°C , 77°F".
-            Return GetMonitorValue(TempValue) + "°C , " + Format(32 + SharedFun.Cint16(TempValue) * 1.8, "###") + "°F"
+            ' Both use the signed value. Example: 25 gives "25°C , 77°F".
+            Return SharedFun.Cint16(TempValue) & "°C , " + Format(32 + SharedFun.Cint16(TempValue) * 1.8, "###") + "°F"
          End If
       End If
    End Function

@@ -4,7 +4,7 @@ Public Class FrmMain
 
     Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The inverse of SaveConfig, so that closing keeps what was stored.
-        InitValue(0) = My.Settings.ModName
+        InitValue(0) = IIf(My.Settings.ModName = "", "MGC320", My.Settings.ModName)
         InitValue(1) = My.Settings.Languange
         InitValue(2) = My.Settings.COM
         InitValue(3) = My.Settings.Technician1
@@ -31,7 +31,7 @@ Public Class FrmMain
         Panel2.Controls.Add(Common.TopLable)
         StatusStrip1.Items.Add(New ToolStripControlHost(Common.ProgressBar))
 
-        CurrentContr = New MGC120(IIf(InitValue(0) = "", "MGC320", InitValue(0)))
+        CurrentContr = New MGC120(InitValue(0))
         Linguister()
         ShowStatus()
         CurrentContr.LoadTree(TreeView1)

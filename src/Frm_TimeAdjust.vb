@@ -2,16 +2,19 @@ Imports SmartGen
 Imports SmartGen.Common
 
 Public Class Frm_TimeAdjust
+    ''' <summary>What the five boxes held when the page opened or at the last write.</summary>
+    Private Held() As Long
 
     Private Sub Frm_TimeAdjust_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Linguister()
         ComCmd.ReadMonitorData = True
-        ' The boxes start at the last values read, so a write changes only what is edited.
+        ' The boxes start at the last values read; a write sends only the boxes edited since.
         EditConfig_1.CValue = Pair(Monitor.油机运行累计小时高位)
         EditConfig_2.CValue = RealTimeData(Monitor.油机运行累计分钟)
         EditConfig_3.CValue = RealTimeData(Monitor.油机运行累计秒种)
         EditConfig_4.CValue = Pair(Monitor.累计开机次数高位)
         EditConfig_5.CValue = Pair(Monitor.累计功率高位)
+        Held = Boxes()
         ShowData()
         Timer1.Enabled = True
     End Sub
@@ -30,6 +33,10 @@ Public Class Frm_TimeAdjust
         Return CLng(RealTimeData(high)) << 16 Or RealTimeData(high + 1)
     End Function
 
+    Private Function Boxes() As Long()
+        Return New Long() {EditConfig_1.CValue, EditConfig_2.CValue, EditConfig_3.CValue, EditConfig_4.CValue, EditConfig_5.CValue}
+    End Function
+
     Friend Sub ShowData()
         ListView1.Items(0).SubItems(1).Text = Pair(Monitor.油机运行累计小时高位) & " h " & RealTimeData(Monitor.油机运行累计分钟) & " min " & RealTimeData(Monitor.油机运行累计秒种) & " s"
         ListView1.Items(1).SubItems(1).Text = Pair(Monitor.累计开机次数高位)
@@ -38,11 +45,16 @@ Public Class Frm_TimeAdjust
 
     ''' <summary>
     ''' The eight registers from 油机运行累计小时高位 (42): hours high and low, minutes, seconds,
-    ''' starts high and low, energy high and low.
+    ''' starts high and low, energy high and low. The slots of a box not edited get &HFFFF, which
+    ''' the cycle skips.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim h As Long = EditConfig_1.CValue, n As Long = EditConfig_4.CValue, w As Long = EditConfig_5.CValue
-        JZDataBuf = New Long() {h >> 16, h And &HFFFF, EditConfig_2.CValue, EditConfig_3.CValue, n >> 16, n And &HFFFF, w >> 16, w And &HFFFF}
+        Dim v() As Long = Boxes(), box() As Integer = {0, 0, 1, 2, 3, 3, 4, 4}
+        JZDataBuf = New Long() {v(0) >> 16, v(0) And &HFFFF, v(1), v(2), v(3) >> 16, v(3) And &HFFFF, v(4) >> 16, v(4) And &HFFFF}
+        For i As Integer = 0 To JZDataBuf.Length - 1
+            If v(box(i)) = Held(box(i)) Then JZDataBuf(i) = &HFFFF
+        Next
+        Held = v
         ComCmd.WriteJZData = Addr_Monitor + Monitor.油机运行累计小时高位
     End Sub
 

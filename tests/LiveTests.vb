@@ -70,20 +70,22 @@ Public Class LiveTests
     Public Sub AccumulationAndCalibrationWritesReachTheRegisters()
         Dim dev As ModbusDevice = StandIn()
         dev.Holding(1053) = 318
-        dev.Holding(Monitor.油机运行累计小时高位) = 1
-        dev.Holding(Monitor.油机运行累计小时低位) = 5
+        Dim before() As UShort = {1, 5, 56, 7, 0, 5, 1, 23456}
+        before.CopyTo(dev.Holding, Monitor.油机运行累计小时高位)
+        ' Opened before any monitor read: the boxes hold 0, and only the edited box is written.
         Dim t As Frm_TimeAdjust = Page(Of Frm_TimeAdjust)("TimeAdjust")
+        t.EditConfig_4.CValue = 413
+        t.Button1.PerformClick()
         Cycle()
         t.ShowData()
-        Assert.Equal("65541 h 0 min 0 s", t.ListView1.Items(0).SubItems(1).Text)
+        Assert.Equal({"65541 h 56 min 7 s", "413"}, {t.ListView1.Items(0).SubItems(1).Text, t.ListView1.Items(1).SubItems(1).Text})
+        ' A later write leaves the starts written before alone.
+        dev.Holding(Monitor.累计开机次数低位) = 414
         t.EditConfig_1.CValue = 70000
-        t.EditConfig_2.CValue = 30
-        t.EditConfig_3.CValue = 15
-        t.EditConfig_4.CValue = 12
         t.EditConfig_5.CValue = 131073
         t.Button1.PerformClick()
         Cycle()
-        Assert.Equal(New UShort() {1, 4464, 30, 15, 0, 12, 2, 1}, dev.Holding.Skip(42).Take(8))
+        Assert.Equal(New UShort() {1, 4464, 56, 7, 0, 414, 2, 1}, dev.Holding.Skip(42).Take(8))
 
         dev.Holding(Addr_Adjust_2000 + Adjust.IB系数) = 777
         dev.Holding(Addr_Adjust_2000 + Adjust.保留94) = 55
@@ -147,7 +149,7 @@ Public Class LiveTests
         Assert.Equal({2, 5, 4, 1}, {start(0, True), start(3, True), start(6, True), start(1, True)})
         Assert.Equal({0, 3, 6, 0, 7}, {start(2, False), start(5, False), start(4, False), start(1, False), start(7, False)})
         Assert.Equal({"++++", "", "OFF", "---", "===", "1500"}, {GetMonitorValue(32767), GetMonitorValue(32768), GetMonitorValue(32769), GetMonitorValue(32770), GetMonitorValue(32771), GetMonitorValue(1500)})
-        Assert.Equal({"25°C , 77°F", "25 °C", "++++°C , ++++°F", "---"}, {GetTempValue(25), GetTempValue(25, 1), GetTempValue(32767), GetTempValue(32770)})
+        Assert.Equal({"25°C , 77°F", "-8°C , 18°F", "25 °C", "++++°C , ++++°F", "---"}, {GetTempValue(25), GetTempValue(65528), GetTempValue(25, 1), GetTempValue(32767), GetTempValue(32770)})
         Assert.Equal({"250kPa , 2.50 Bar , 36.25 Psi", "250 kPa", "OFF"}, {GetPressValue(250), GetPressValue(250, 1), GetPressValue(32769)})
         Assert.Equal({"50 %", "++++ %", ""}, {GetLevelValue(50), GetLevelValue(32767), GetLevelValue(32768)})
     End Sub

@@ -31,7 +31,7 @@ Public Class StartTests
         Shut()
         Global.MGC120.My.Settings.ModName = ""
         main = Start()
-        Assert.Equal("MGC320", main.Label1.Text)
+        Assert.Equal({"MGC320", "MGC320"}, {main.Label1.Text, InitValue(0)})
         Assert.Single(main.TreeView1.Nodes.Find("Mains", True))
         main.MenuSimpChinese.PerformClick()
         Assert.Equal("市电", main.TreeView1.Nodes("Config").Nodes("Mains").Text)
