@@ -477,13 +477,14 @@ ReadWriteErr:
 
       ' A mismatch asks the user. Closing the dialog with OK counts as a correct password.
       If ModPassword <> ContrPassword Then
-         Dim pw = New InPW
+         Using pw = New InPW
 
-         If pw.ShowDialog = DialogResult.OK Then
-            Return ReadPWResult.密码正确
-         Else
-            Return ReadPWResult.密码错误
-         End If
+            If pw.ShowDialog = DialogResult.OK Then
+               Return ReadPWResult.密码正确
+            Else
+               Return ReadPWResult.密码错误
+            End If
+         End Using
       Else
          Return ReadPWResult.密码正确
       End If
@@ -509,7 +510,7 @@ ReadWriteErr:
 
    Public Function GetTempValue(TempValue As UInt16, Optional Flag As Byte = 0) As String
       If Flag = 1 Then
-         Return GetMonitorValue(TempValue) + " °C"
+         Return IIf(TempValue > 32771, SharedFun.Cint16(TempValue), GetMonitorValue(TempValue)) & " °C"
       Else
          If (TempValue = 32767) Then
             Return GetMonitorValue(TempValue) + "°C , " + GetMonitorValue(TempValue) + "°F"

@@ -72,12 +72,12 @@ Public Class Frm_Input
             Label2.Text = "輸入口1"
         Else
             GroupBox6.Text = "Digital inputs"
-            CheckBox1.Text = "急停输入设置"
-            CheckBox2.Text = "远程开机开关量输入"
-            CheckBox3.Text = "油压开关量输入"
-            EditConfig_1.CName = "Dealy"
-            EditConfig_2.CName = "Dealy"
-            EditConfig_3.CName = "Dealy"
+            CheckBox1.Text = "Emergency Stop Input"
+            CheckBox2.Text = "Remote Start Input"
+            CheckBox3.Text = "Oil Pressure Input"
+            EditConfig_1.CName = "Delay"
+            EditConfig_2.CName = "Delay"
+            EditConfig_3.CName = "Delay"
             EditConfig_6.CName = "Input 1 Delay"
             Label2.Text = "Input 1"
         End If

@@ -109,8 +109,8 @@ Public Class Frm_Sensor
 
             EditConfig_12.CName = "High Temp. Stop"
             EditConfig_13.CName = "Low Warning Value"
-            EditConfig_1.CName = "Low Warning Value"
-            EditConfig_2.CName = "Low Level Stop"
+            EditConfig_1.CName = "High Level Pump Stop"
+            EditConfig_2.CName = "Low Level Pump Start"
 
         End If
 
@@ -140,7 +140,7 @@ Public Class Frm_Sensor
 
         ' The editor may change Curve_Index, so the combo is resynced after the dialog returns.
         ComboBox1.SelectedIndex = CurveDefine.Curve_Index
-        cf.Close()
+        cf.Dispose()
 
     End Sub
 
@@ -182,7 +182,7 @@ Public Class Frm_Sensor
 
         ' Same resync as Button1_Click: the combo takes whatever index the editor left.
         ComboBox3.SelectedIndex = CurveDefine.Curve_Index
-        cf.Close()
+        cf.Dispose()
 
     End Sub
 

@@ -249,6 +249,15 @@ Public Class MGC120
 
             Next
             xmlw.WriteEndElement()
+            xmlw.WriteStartElement(BigConfig_1063.Name)
+            i = 0
+            For Each config In BigConfig_1063.ConfigList
+                i = i + 1
+                xmlw.WriteStartElement("N" & Format(i, "0000"))
+                xmlw.WriteAttributeString("Value", config.IndataValue)
+                xmlw.WriteEndElement()
+            Next
+            xmlw.WriteEndElement()
             'save the value of 2000 configuration
             xmlw.WriteStartElement(BigConfig_2000.Name)
             i = 0
@@ -300,6 +309,7 @@ Public Class MGC120
             ' SelectSingleNode with "//" takes the first element of that name anywhere in the
             ' document. Section names must therefore not repeat elsewhere in the file.
             LoadBigConfig(BigConfig_1000, xmldoc)
+            LoadBigConfig(BigConfig_1063, xmldoc)
             LoadBigConfig(BigConfig_2000, xmldoc)
             LoadBigConfig(BigConfig_1106, xmldoc)
 
@@ -353,7 +363,8 @@ Public Class MGC120
                 BigConfig_1063.ConfigList(CNT1).IndataValue = Val(Mid(tempStr, (CNT1 + 63) * 5 + 11, 5))
             Next
             For CNT1 = 0 To BigConfig_2000.ConfigList.Count - 1
-                BigConfig_2000.ConfigList(CNT1).IndataValue = Val(Mid(tempStr, CNT1 * 5 + 11, 5))
+                ' The calibration follows the twelve fields of Config_1063, from field 75.
+                BigConfig_2000.ConfigList(CNT1).IndataValue = Val(Mid(tempStr, (CNT1 + 75) * 5 + 11, 5))
             Next
             ' The open page shows the converted values, so that SaveFile keeps them.
             ReadValueFlag = True

@@ -187,7 +187,7 @@ Module MainWork
                         Dim vals As Long = JZDataBuf(i)
                         ' The register is the low 16 bits of WriteJZData plus the slot index. With
                         ' a low word of &H0010, slot 3 goes to &H0013.
-                        If ReadWriteData(0, 6, CUShort((ComCmd.WriteJZData And &HFFFF) + i), CUShort(JZDataBuf(i)), 0) = False Then
+                        If ReadWriteData(ModAddr, 6, CUShort((ComCmd.WriteJZData And &HFFFF) + i), CUShort(JZDataBuf(i)), 0) = False Then
                             ' A failed register write abandons the remaining slots and resets the
                             ' cycle.
                             WorkNum = 0 : ComCmd.WriteJZData = &H0 : Exit For

@@ -13,10 +13,11 @@ Public Class FileTests
     End Sub
 
     <Fact>
-    Public Sub SaveThenLoadGivesBackAllThreeBlocks()
+    Public Sub SaveThenLoadGivesBackAllFourBlocks()
         Dim contr As New MGC120.MGC120("MGC320")
         Dim path As String = IO.Path.Combine(Dir, "round.HGM")
         BigConfig_1000.ConfigList(Config_1000.过流延时).IndataValue = 77
+        BigConfig_1063.ConfigList(Config_1063.保留70).IndataValue = 55
         BigConfig_2000.ConfigList(Adjust.IB系数).IndataValue = 987
         BigConfig_1106.ConfigList(Config_1106.油压第3个点Y).IndataValue = 345
         IFWriteContrPassword = True
@@ -25,6 +26,7 @@ Public Class FileTests
         IFWriteContrPassword = False
         Assert.True(contr.LoadFile(path))
         Assert.Equal(77, BigConfig_1000.ConfigList(Config_1000.过流延时).IndataValue)
+        Assert.Equal(55, BigConfig_1063.ConfigList(Config_1063.保留70).IndataValue)
         Assert.Equal(987, BigConfig_2000.ConfigList(Adjust.IB系数).IndataValue)
         Assert.Equal(345, BigConfig_1106.ConfigList(Config_1106.油压第3个点Y).IndataValue)
         Assert.True(IFWriteContrPassword)
@@ -47,16 +49,17 @@ Public Class FileTests
     Public Sub ConvertConfigFileWritesTheFirstFreeNumberedFile()
         Dim contr As New MGC120.MGC120("MGC320")
         Dim text As String = "OLDFILE   "
-        For k As Integer = 0 To 74
+        For k As Integer = 0 To 102
             text &= (1000 + k).ToString().PadLeft(5)
         Next
         IO.File.WriteAllText(IO.Path.Combine(Dir, "old_1.hgm"), "")
         Assert.True(contr.ConvertConfigFile(IO.Path.Combine(Dir, "old.txt"), text))
-        Assert.Equal(1000 + 63, BigConfig_1063.ConfigList(0).IndataValue)
-        Assert.Equal(1000 + 74, BigConfig_1063.ConfigList(11).IndataValue)
         contr = New MGC120.MGC120("MGC320")
         Assert.True(contr.LoadFile(IO.Path.Combine(Dir, "old_2.hgm")))
         Assert.Equal(1000 + 70, BigConfig_1000.ConfigList(70).IndataValue)
-        Assert.Equal(1000 + 27, BigConfig_2000.ConfigList(27).IndataValue)
+        Assert.Equal(1000 + 63, BigConfig_1063.ConfigList(0).IndataValue)
+        Assert.Equal(1000 + 74, BigConfig_1063.ConfigList(11).IndataValue)
+        Assert.Equal(1000 + 75, BigConfig_2000.ConfigList(0).IndataValue)
+        Assert.Equal(1000 + 102, BigConfig_2000.ConfigList(27).IndataValue)
     End Sub
 End Class

@@ -149,7 +149,7 @@ Public Class LiveTests
         Assert.Equal({2, 5, 4, 1}, {start(0, True), start(3, True), start(6, True), start(1, True)})
         Assert.Equal({0, 3, 6, 0, 7}, {start(2, False), start(5, False), start(4, False), start(1, False), start(7, False)})
         Assert.Equal({"++++", "", "OFF", "---", "===", "1500"}, {GetMonitorValue(32767), GetMonitorValue(32768), GetMonitorValue(32769), GetMonitorValue(32770), GetMonitorValue(32771), GetMonitorValue(1500)})
-        Assert.Equal({"25°C , 77°F", "-8°C , 18°F", "25 °C", "++++°C , ++++°F", "---"}, {GetTempValue(25), GetTempValue(65528), GetTempValue(25, 1), GetTempValue(32767), GetTempValue(32770)})
+        Assert.Equal({"25°C , 77°F", "-8°C , 18°F", "25 °C", "-8 °C", "++++°C , ++++°F", "---"}, {GetTempValue(25), GetTempValue(65528), GetTempValue(25, 1), GetTempValue(65528, 1), GetTempValue(32767), GetTempValue(32770)})
         Assert.Equal({"250kPa , 2.50 Bar , 36.25 Psi", "250 kPa", "OFF"}, {GetPressValue(250), GetPressValue(250, 1), GetPressValue(32769)})
         Assert.Equal({"50 %", "++++ %", ""}, {GetLevelValue(50), GetLevelValue(32767), GetLevelValue(32768)})
     End Sub

@@ -112,6 +112,20 @@ Public Class PageTests
     End Sub
 
     <Fact>
+    Public Sub InputAndSensorPagesSpeakEnglish()
+        Dim lang As SmartGen.Common._Language = SmartGen.Common.Language
+        SmartGen.Common.Language = SmartGen.Common._Language.English
+        Try
+            Dim f As Frm_Input = OpenPage("Input")
+            Assert.Equal({"Emergency Stop Input", "Remote Start Input", "Oil Pressure Input"}, {f.CheckBox1.Text, f.CheckBox2.Text, f.CheckBox3.Text})
+            Dim s As Frm_Sensor = OpenPage("Sensor")
+            Assert.Equal(4, {s.EditConfig_12, s.EditConfig_13, s.EditConfig_1, s.EditConfig_2}.Select(Function(e) e.CName).Distinct().Count())
+        Finally
+            SmartGen.Common.Language = lang
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OutputPageKeepsItsEntries()
         RoundTrip("Output", 39, 40)
     End Sub
