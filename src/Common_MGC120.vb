@@ -259,8 +259,8 @@ M10:
          Else
             For ltmp = 0 To sentlen - 1 Step 2
                ' Words are big-endian. Bytes 12h 34h give 1234h.
-               InData(ltmp / 2 + Num1) = CType(RxdData(ltmp + StartPos), UShort)
-               InData(ltmp / 2 + Num1) = CType((InData(ltmp / 2 + Num1) << 8) + (RxdData(ltmp + StartPos + 1)), UShort)
+               InData(ltmp / 2 + Num1) = RxdData(ltmp + StartPos)
+               InData(ltmp / 2 + Num1) = (InData(ltmp / 2 + Num1) << 8) + RxdData(ltmp + StartPos + 1)
             Next
          End If
          ReadWriteData = True
@@ -434,12 +434,12 @@ ReadWriteErr:
             If Len(str) = 0 Then Exit For
             EventRecord(j).EventItem = str
 
-            EventRecord(j).EventDate = "20" & Right(Format(CUShort(InData(i + 1) >> 8), "00"), 2) & "-" &
+            EventRecord(j).EventDate = "20" & Right(Format(InData(i + 1) >> 8, "00"), 2) & "-" &
                Right(Format(InData(i + 1) Mod 256, "00"), 2) & "-" &
-               Right(Format(CUShort(InData(i + 2) >> 8), "00"), 2)
+               Right(Format(InData(i + 2) >> 8, "00"), 2)
 
             EventRecord(j).EventTime = Format(InData(i + 2) Mod 256, "00") & ":" &
-                  Format(CUShort(InData(i + 3) >> 8), "00") & ":" &
+                  Format(InData(i + 3) >> 8, "00") & ":" &
                   Format(InData(i + 3) Mod 256, "00")
 
             j = j + 1
@@ -560,7 +560,6 @@ ReadWriteErr:
    Public Function ReadMoudleInfo() As Boolean
       Dim TmpStr As String
       Dim i As Integer
-      Dim workingTime As UShort
       If ReadWriteData(Common.ModAddr, &H4, 0, &H10) = False Then
          WorkNum = 0
          Return False
@@ -574,7 +573,6 @@ ReadWriteErr:
          TmpStr = TmpStr + Chr(InData(i) And 255)
          TmpStr = TmpStr + Chr(InData(i) >> 8)
       Next
-      workingTime = InData(15)
 
       TmpStr = Trim(TmpStr)
 

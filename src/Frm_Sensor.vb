@@ -40,7 +40,6 @@ Public Class Frm_Sensor
             ' defines the saved code.
             ComboBox1.SelectedIndex = BigConfig_1000.ConfigList(60).IndataValue
 
-            Dim tm As UInt16 = BigConfig_1000.ConfigList(62).IndataValue
             ComboBox3.SelectedIndex = BigConfig_1000.ConfigList(62).IndataValue
 
             EditConfig_12.CValue = BigConfig_1000.ConfigList(30).IndataValue

@@ -183,8 +183,6 @@ Module MainWork
                 For i As Integer = 0 To JZDataBuf.Length - 1
                     ' A slot holding &HFFFF is skipped, not written.
                     If JZDataBuf(i) <> &HFFFF Then
-                        Dim addr As Long = (ComCmd.WriteJZData And &HFFFF) + i
-                        Dim vals As Long = JZDataBuf(i)
                         ' The register is the low 16 bits of WriteJZData plus the slot index. With
                         ' a low word of &H0010, slot 3 goes to &H0013.
                         If ReadWriteData(ModAddr, 6, CUShort((ComCmd.WriteJZData And &HFFFF) + i), CUShort(JZDataBuf(i)), 0) = False Then
