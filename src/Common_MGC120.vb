@@ -19,11 +19,11 @@ Module Common_MGC120
          ' Choosing "USB" closes any open serial port; the HID path does not use it.
          If InitValue(2) = "USB" Then
             If COM.IsOpen Then COM.Close()
-            ComStyle = 2
+            ComStyle = ComType.USB
             USB_Com = True
             Common.USB_Com = True
          Else
-            ComStyle = 1
+            ComStyle = ComType.Com
             USB_Com = False
             Common.USB_Com = False
             If COM.IsOpen Then
@@ -400,7 +400,7 @@ ReadWriteErr:
       Try
          Common.ProgressBar.Value = 40
          '先只读取STARTNUM,ENDNUM
-         If ReadWriteData(Common.ModAddr, &H3, 10000, 2) = False Then Return False
+         If ReadWriteData(Common.ModAddr, &H3, EventAddr, 2) = False Then Return False
          Common.ProgressBar.Value = 60
          cnt = InData(0)
          lastpos = InData(1)
@@ -409,7 +409,7 @@ ReadWriteErr:
             Return True
          End If
          ReDim EventRecord(cnt - 1)
-         If ReadWriteData(Common.ModAddr, &H3, 10002, 4 * cnt) = False Then Return False
+         If ReadWriteData(Common.ModAddr, &H3, EventAddr + 2, 4 * cnt) = False Then Return False
          Common.ProgressBar.Value = 85
 
          j = 0
@@ -463,8 +463,8 @@ ReadWriteErr:
       End Try
    End Function
    Public Function ClearEvent() As Boolean
-      If ReadWriteData(0, 6, 10000, 0) = False Then Return False
-      If ReadWriteData(0, 6, 10001, 0) = False Then Return False
+      If ReadWriteData(0, 6, EventAddr, 0) = False Then Return False
+      If ReadWriteData(0, 6, EventAddr + 1, 0) = False Then Return False
       RaiseEvent Clear_Event()
       Return True
    End Function
@@ -472,7 +472,7 @@ ReadWriteErr:
    Public Function ReadModulePassword() As ReadPWResult
 
 
-      If ReadWriteData(Common.ModAddr, &H3, Addr_Config_1000 + &H35, 1) = False Then Return ReadPWResult.通讯失败
+      If ReadWriteData(Common.ModAddr, &H3, Addr_Config_1000 + Config_1000.口令, 1) = False Then Return ReadPWResult.通讯失败
       ModPassword = InData(0)
 
       ' A mismatch asks the user. Closing the dialog with OK counts as a correct password.
@@ -560,7 +560,7 @@ ReadWriteErr:
    Public Function ReadMoudleInfo() As Boolean
       Dim TmpStr As String
       Dim i As Integer
-      If ReadWriteData(Common.ModAddr, &H4, 0, &H10) = False Then
+      If ReadWriteData(Common.ModAddr, &H4, Addr_ModuleInfo_Fun04, ModuleInfo_Fun04.总数) = False Then
          WorkNum = 0
          Return False
       End If
@@ -569,7 +569,7 @@ ReadWriteErr:
       TmpStr = Nothing
       ' Words 0-9 hold a 20-character name, low byte first in each word. Words 10-14 hold the
       ' version.
-      For i = 0 To 9
+      For i = ModuleInfo_Fun04.模块名称1 To ModuleInfo_Fun04.模块名称10
          TmpStr = TmpStr + Chr(InData(i) And 255)
          TmpStr = TmpStr + Chr(InData(i) >> 8)
       Next
@@ -587,7 +587,7 @@ ReadWriteErr:
       End Select
 
       TmpStr = ""
-      For i = 10 To 14
+      For i = ModuleInfo_Fun04.版本号1 To ModuleInfo_Fun04.版本号5
          TmpStr = TmpStr + Chr(InData(i) And 255)
          TmpStr = TmpStr + Chr(InData(i) >> 8)
       Next

@@ -32,9 +32,9 @@ Module MainWork
                     Exit Select
                 End If
                 ' The shutdown bit is tested first, so it wins when the warning bit is also set.
-                If SharedFun.BitByteN(RealTimeByteData(0), 2) Then
+                If SharedFun.BitByteN(RealTimeByteData(JianKong.JianKong1), JianKong1.公共停机报警) Then
                     AlarmType = _AlarmType.停机
-                ElseIf SharedFun.BitByteN(RealTimeByteData(0), 1) Then
+                ElseIf SharedFun.BitByteN(RealTimeByteData(JianKong.JianKong1), JianKong1.公共警告报警) Then
                     AlarmType = _AlarmType.警告
                 Else
                     AlarmType = _AlarmType.正常
@@ -43,11 +43,11 @@ Module MainWork
                 ' Without ReadMonitorData only the alarm state is polled, and queued requests are
                 ' not dispatched.
                 If ComCmd.ReadMonitorData = False Then Exit Select
-                If (ReadWriteData(ModAddr, 3, 0, 58, 0)) = False Then
+                If (ReadWriteData(ModAddr, 3, Addr_Monitor, Monitor.总数, 0)) = False Then
                     WorkNum = 0
                     Exit Select
                 End If
-                For i As Integer = 0 To 57
+                For i As Integer = 0 To Monitor.总数 - 1
                     RealTimeData(i) = InData(i)
                 Next
                 ' The counter runs from 0 to 6, so the two configuration blocks are re-read once
@@ -64,10 +64,10 @@ Module MainWork
                     End If
                 End If
                 If ComCmd.ReadJZData Then
-                    If (ReadWriteData(ModAddr, 3, Addr_Adjust_2000, 28, 0)) = False Then
+                    If (ReadWriteData(ModAddr, 3, Addr_Adjust_2000, Adjust.总数, 0)) = False Then
                         WorkNum = 0 : Exit Select
                     End If
-                    For i As Integer = 0 To 27
+                    For i As Integer = 0 To Adjust.总数 - 1
                         JZSJData(i) = InData(i)
                     Next
                 End If
@@ -127,13 +127,13 @@ Module MainWork
                 End If
             Case 6
                 If Not ComCmd.WConfig Then Exit Select
-                ' A result of 0 reports failure and 2 cancels without a message. Any other value
-                ' continues. Exit Sub keeps WorkNum, so the next call moves on to Case 7.
-                Select Case CInt(ReadModulePassword())
-                    Case 0
+                ' A failed read reports failure and a wrong password cancels without a message. A
+                ' right password continues. Exit Sub keeps WorkNum, so the next call moves on to Case 7.
+                Select Case ReadModulePassword()
+                    Case ReadPWResult.通讯失败
                         ComCmd.WConfig = False : MsgBox(Common_MGC120.Info(ParaSet.info_Text.写入数据失败), MsgBoxStyle.Information, Common_MGC120.Info(ParaSet.info_Text.提示))
                         Exit Sub
-                    Case 2
+                    Case ReadPWResult.密码错误
                         ComCmd.WConfig = False : ProgressBar.Visible = False
                         Exit Sub
                 End Select
@@ -172,11 +172,11 @@ Module MainWork
                 End If
             Case 7
                 If ComCmd.WriteJZData = &H0 Then Exit Select
-                Select Case CInt(ReadModulePassword())
-                    Case 0
+                Select Case ReadModulePassword()
+                    Case ReadPWResult.通讯失败
                         ComCmd.WriteJZData = &H0 : MsgBox(Common_MGC120.Info(ParaSet.info_Text.写入数据失败), MsgBoxStyle.Information, Common_MGC120.Info(ParaSet.info_Text.提示))
                         Exit Sub
-                    Case 2
+                    Case ReadPWResult.密码错误
                         ComCmd.WriteJZData = &H0 : ProgressBar.Visible = False
                         Exit Sub
                 End Select
@@ -203,11 +203,11 @@ Module MainWork
     End Sub
 
     ''' <summary>
-    ''' Puts entry 53 of block 1000 back to its initial value and clears IFWriteContrPassword.
+    ''' Puts 口令 of block 1000 back to its initial value and clears IFWriteContrPassword.
     ''' Called after every configuration read and every failed write.
     ''' </summary>
     Public Sub RestoreInitPassword()
         IFWriteContrPassword = False
-        BigConfig_1000.ConfigList(53).IndataValue = BigConfig_1000.ConfigList(53).InitValue
+        BigConfig_1000.ConfigList(Config_1000.口令).IndataValue = BigConfig_1000.ConfigList(Config_1000.口令).InitValue
     End Sub
 End Module
