@@ -15,10 +15,10 @@ Public Class Frm_Engine
     ' Each control's number is the Config_1000 ordinal it shows; a combo's position is the stored code.
     Private Sub ReadValue()
         Try
-            EditConfig_8.CValue = BigConfig_1000.ConfigList(8).IndataValue
-            EditConfig_42.CValue = BigConfig_1000.ConfigList(42).IndataValue
-            ComboBox54.SelectedIndex = BigConfig_1000.ConfigList(54).IndataValue
-            EditConfig_56.CValue = BigConfig_1000.ConfigList(56).IndataValue
+            EditConfig_8.CValue = BigConfig_1000.ConfigList(Config_1000.起动次数).IndataValue
+            EditConfig_42.CValue = BigConfig_1000.ConfigList(Config_1000.燃油时间).IndataValue
+            ComboBox54.SelectedIndex = BigConfig_1000.ConfigList(Config_1000.起动成功条件).IndataValue
+            EditConfig_56.CValue = BigConfig_1000.ConfigList(Config_1000.起动成功时发电频率).IndataValue
         Catch ex As Exception
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
@@ -26,10 +26,10 @@ Public Class Frm_Engine
 
     Private Sub WriteValue()
         Try
-            BigConfig_1000.ConfigList(8).IndataValue = EditConfig_8.CValue
-            BigConfig_1000.ConfigList(42).IndataValue = EditConfig_42.CValue
-            BigConfig_1000.ConfigList(54).IndataValue = ComboBox54.SelectedIndex
-            BigConfig_1000.ConfigList(56).IndataValue = EditConfig_56.CValue
+            BigConfig_1000.ConfigList(Config_1000.起动次数).IndataValue = EditConfig_8.CValue
+            BigConfig_1000.ConfigList(Config_1000.燃油时间).IndataValue = EditConfig_42.CValue
+            BigConfig_1000.ConfigList(Config_1000.起动成功条件).IndataValue = ComboBox54.SelectedIndex
+            BigConfig_1000.ConfigList(Config_1000.起动成功时发电频率).IndataValue = EditConfig_56.CValue
         Catch ex As Exception
             MsgBox(Me.Text & " - WriteValue() Error!", MsgBoxStyle.Information, "提示")
         End Try

@@ -15,15 +15,15 @@ Public Class Frm_Gens
     ' Each control's number is the Config_1000 ordinal it shows; a combo's position is the stored code.
     Private Sub ReadValue()
         Try
-            EditConfig_20.CValue = BigConfig_1000.ConfigList(20).IndataValue
-            EditConfig_21.CValue = BigConfig_1000.ConfigList(21).IndataValue
-            EditConfig_22.CValue = BigConfig_1000.ConfigList(22).IndataValue
-            EditConfig_23.CValue = BigConfig_1000.ConfigList(23).IndataValue
-            EditConfig_26.CValue = BigConfig_1000.ConfigList(26).IndataValue
-            EditConfig_27.CValue = BigConfig_1000.ConfigList(27).IndataValue
-            EditConfig_28.CValue = BigConfig_1000.ConfigList(28).IndataValue
-            EditConfig_29.CValue = BigConfig_1000.ConfigList(29).IndataValue
-            ComboBox59.SelectedIndex = BigConfig_1000.ConfigList(59).IndataValue
+            EditConfig_20.CValue = BigConfig_1000.ConfigList(Config_1000.发电机极数).IndataValue
+            EditConfig_21.CValue = BigConfig_1000.ConfigList(Config_1000.发电异常延时).IndataValue
+            EditConfig_22.CValue = BigConfig_1000.ConfigList(Config_1000.发电过压停机阈值).IndataValue
+            EditConfig_23.CValue = BigConfig_1000.ConfigList(Config_1000.发电欠压停机阈值).IndataValue
+            EditConfig_26.CValue = BigConfig_1000.ConfigList(Config_1000.欠频停机阈值).IndataValue
+            EditConfig_27.CValue = BigConfig_1000.ConfigList(Config_1000.过频停机阈值).IndataValue
+            EditConfig_28.CValue = BigConfig_1000.ConfigList(Config_1000.欠频停机延时).IndataValue
+            EditConfig_29.CValue = BigConfig_1000.ConfigList(Config_1000.过频停机延时).IndataValue
+            ComboBox59.SelectedIndex = BigConfig_1000.ConfigList(Config_1000.交流制式).IndataValue
         Catch ex As Exception
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
@@ -31,15 +31,15 @@ Public Class Frm_Gens
 
     Private Sub WriteValue()
         Try
-            BigConfig_1000.ConfigList(20).IndataValue = EditConfig_20.CValue
-            BigConfig_1000.ConfigList(21).IndataValue = EditConfig_21.CValue
-            BigConfig_1000.ConfigList(22).IndataValue = EditConfig_22.CValue
-            BigConfig_1000.ConfigList(23).IndataValue = EditConfig_23.CValue
-            BigConfig_1000.ConfigList(26).IndataValue = EditConfig_26.CValue
-            BigConfig_1000.ConfigList(27).IndataValue = EditConfig_27.CValue
-            BigConfig_1000.ConfigList(28).IndataValue = EditConfig_28.CValue
-            BigConfig_1000.ConfigList(29).IndataValue = EditConfig_29.CValue
-            BigConfig_1000.ConfigList(59).IndataValue = ComboBox59.SelectedIndex
+            BigConfig_1000.ConfigList(Config_1000.发电机极数).IndataValue = EditConfig_20.CValue
+            BigConfig_1000.ConfigList(Config_1000.发电异常延时).IndataValue = EditConfig_21.CValue
+            BigConfig_1000.ConfigList(Config_1000.发电过压停机阈值).IndataValue = EditConfig_22.CValue
+            BigConfig_1000.ConfigList(Config_1000.发电欠压停机阈值).IndataValue = EditConfig_23.CValue
+            BigConfig_1000.ConfigList(Config_1000.欠频停机阈值).IndataValue = EditConfig_26.CValue
+            BigConfig_1000.ConfigList(Config_1000.过频停机阈值).IndataValue = EditConfig_27.CValue
+            BigConfig_1000.ConfigList(Config_1000.欠频停机延时).IndataValue = EditConfig_28.CValue
+            BigConfig_1000.ConfigList(Config_1000.过频停机延时).IndataValue = EditConfig_29.CValue
+            BigConfig_1000.ConfigList(Config_1000.交流制式).IndataValue = ComboBox59.SelectedIndex
         Catch ex As Exception
             MsgBox(Me.Text & " - WriteValue() Error!", MsgBoxStyle.Information, "提示")
         End Try

@@ -38,9 +38,9 @@ Public Class Frm_Input
         Dim ex As Exception
 
         Try
-            EditConfig_6.CValue = Define_MGC120.BigConfig_1000.ConfigList(64).IndataValue    '输入口1延时
-            ' Entry 63 holds the function as a position in ComboBox1's list.
-            ComboBox1.SelectedIndex = Define_MGC120.BigConfig_1000.ConfigList(63).IndataValue
+            EditConfig_6.CValue = Define_MGC120.BigConfig_1000.ConfigList(Config_1000.输入口1延时).IndataValue
+            ' 输入口1设置 holds the function as a position in ComboBox1's list.
+            ComboBox1.SelectedIndex = Define_MGC120.BigConfig_1000.ConfigList(Config_1000.输入口1设置).IndataValue
 
         Catch ex
             MsgBox(Me.Text + " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
@@ -50,9 +50,9 @@ Public Class Frm_Input
         Dim ex As Exception
 
         Try
-            Define_MGC120.BigConfig_1000.ConfigList(64).IndataValue = EditConfig_6.CValue    '输入口１延时
+            Define_MGC120.BigConfig_1000.ConfigList(Config_1000.输入口1延时).IndataValue = EditConfig_6.CValue
             ' With nothing selected, -1 is stored.
-            Define_MGC120.BigConfig_1000.ConfigList(63).IndataValue = ComboBox1.SelectedIndex
+            Define_MGC120.BigConfig_1000.ConfigList(Config_1000.输入口1设置).IndataValue = ComboBox1.SelectedIndex
         Catch ex
             MsgBox(Me.Text + " - WriteValue() Error!", MsgBoxStyle.Information, "提示")
         End Try

@@ -25,18 +25,18 @@ Public Class Frm_Loads
     ''' </summary>
     Private Sub ReadValue()
         Try
-            EditConfig_14.CValue = BigConfig_1000.ConfigList(32).IndataValue
-            EditConfig_15.CValue = BigConfig_1000.ConfigList(33).IndataValue
-            EditConfig_16.CValue = BigConfig_1000.ConfigList(34).IndataValue
-            EditConfig_17.CValue = BigConfig_1000.ConfigList(35).IndataValue
-            EditConfig_18.CValue = BigConfig_1000.ConfigList(36).IndataValue
-            EditConfig_19.CValue = BigConfig_1000.ConfigList(37).IndataValue
-            ' Needs the items added in Load. An index outside the list throws, so fields 68 to 70
+            EditConfig_14.CValue = BigConfig_1000.ConfigList(Config_1000.电池电压过高阈值).IndataValue
+            EditConfig_15.CValue = BigConfig_1000.ConfigList(Config_1000.电池电压过低阈值).IndataValue
+            EditConfig_16.CValue = BigConfig_1000.ConfigList(Config_1000.电流互感器变比).IndataValue
+            EditConfig_17.CValue = BigConfig_1000.ConfigList(Config_1000.满载电流).IndataValue
+            EditConfig_18.CValue = BigConfig_1000.ConfigList(Config_1000.过流百分比).IndataValue
+            EditConfig_19.CValue = BigConfig_1000.ConfigList(Config_1000.过流延时).IndataValue
+            ' Needs the items added in Load. An index outside the list throws, so the three fields
             ' below keep their previous values.
-            ComboBox1.SelectedIndex = BigConfig_1000.ConfigList(38).IndataValue
-            EditConfig_2.CValue = BigConfig_1000.ConfigList(68).IndataValue
-            EditConfig_3.CValue = BigConfig_1000.ConfigList(69).IndataValue
-            EditConfig_4.CValue = BigConfig_1000.ConfigList(70).IndataValue
+            ComboBox1.SelectedIndex = BigConfig_1000.ConfigList(Config_1000.过流动作).IndataValue
+            EditConfig_2.CValue = BigConfig_1000.ConfigList(Config_1000.满载B相电流).IndataValue
+            EditConfig_3.CValue = BigConfig_1000.ConfigList(Config_1000.满载C相电流).IndataValue
+            EditConfig_4.CValue = BigConfig_1000.ConfigList(Config_1000.额定有功).IndataValue
         Catch ex As Exception
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
@@ -44,18 +44,18 @@ Public Class Frm_Loads
 
     Private Sub WriteValue()
         Try
-            BigConfig_1000.ConfigList(32).IndataValue = EditConfig_14.CValue
-            BigConfig_1000.ConfigList(33).IndataValue = EditConfig_15.CValue
-            BigConfig_1000.ConfigList(34).IndataValue = EditConfig_16.CValue
-            BigConfig_1000.ConfigList(35).IndataValue = EditConfig_17.CValue
-            BigConfig_1000.ConfigList(36).IndataValue = EditConfig_18.CValue
-            BigConfig_1000.ConfigList(37).IndataValue = EditConfig_19.CValue
+            BigConfig_1000.ConfigList(Config_1000.电池电压过高阈值).IndataValue = EditConfig_14.CValue
+            BigConfig_1000.ConfigList(Config_1000.电池电压过低阈值).IndataValue = EditConfig_15.CValue
+            BigConfig_1000.ConfigList(Config_1000.电流互感器变比).IndataValue = EditConfig_16.CValue
+            BigConfig_1000.ConfigList(Config_1000.满载电流).IndataValue = EditConfig_17.CValue
+            BigConfig_1000.ConfigList(Config_1000.过流百分比).IndataValue = EditConfig_18.CValue
+            BigConfig_1000.ConfigList(Config_1000.过流延时).IndataValue = EditConfig_19.CValue
             ' The combo's position is stored as the action code, so the item order must match the
             ' table's codes.
-            BigConfig_1000.ConfigList(38).IndataValue = ComboBox1.SelectedIndex
-            BigConfig_1000.ConfigList(68).IndataValue = EditConfig_2.CValue
-            BigConfig_1000.ConfigList(69).IndataValue = EditConfig_3.CValue
-            BigConfig_1000.ConfigList(70).IndataValue = EditConfig_4.CValue
+            BigConfig_1000.ConfigList(Config_1000.过流动作).IndataValue = ComboBox1.SelectedIndex
+            BigConfig_1000.ConfigList(Config_1000.满载B相电流).IndataValue = EditConfig_2.CValue
+            BigConfig_1000.ConfigList(Config_1000.满载C相电流).IndataValue = EditConfig_3.CValue
+            BigConfig_1000.ConfigList(Config_1000.额定有功).IndataValue = EditConfig_4.CValue
         Catch ex As Exception
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try

@@ -15,12 +15,12 @@ Public Class Frm_Mains
     ' Each control's number is the Config_1000 ordinal it shows; a combo's position is the stored code.
     Private Sub ReadValue()
         Try
-            EditConfig_0.CValue = BigConfig_1000.ConfigList(0).IndataValue
-            EditConfig_1.CValue = BigConfig_1000.ConfigList(1).IndataValue
-            EditConfig_2.CValue = BigConfig_1000.ConfigList(2).IndataValue
-            EditConfig_3.CValue = BigConfig_1000.ConfigList(3).IndataValue
-            EditConfig_4.CValue = BigConfig_1000.ConfigList(4).IndataValue
-            ComboBox5.SelectedIndex = BigConfig_1000.ConfigList(5).IndataValue
+            EditConfig_0.CValue = BigConfig_1000.ConfigList(Config_1000.市电正常延时).IndataValue
+            EditConfig_1.CValue = BigConfig_1000.ConfigList(Config_1000.市电异常延时).IndataValue
+            EditConfig_2.CValue = BigConfig_1000.ConfigList(Config_1000.市电欠压阈值).IndataValue
+            EditConfig_3.CValue = BigConfig_1000.ConfigList(Config_1000.市电过压阈值).IndataValue
+            EditConfig_4.CValue = BigConfig_1000.ConfigList(Config_1000.开关转换间隔).IndataValue
+            ComboBox5.SelectedIndex = BigConfig_1000.ConfigList(Config_1000.市电不检测选项).IndataValue
         Catch ex As Exception
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
@@ -28,12 +28,12 @@ Public Class Frm_Mains
 
     Private Sub WriteValue()
         Try
-            BigConfig_1000.ConfigList(0).IndataValue = EditConfig_0.CValue
-            BigConfig_1000.ConfigList(1).IndataValue = EditConfig_1.CValue
-            BigConfig_1000.ConfigList(2).IndataValue = EditConfig_2.CValue
-            BigConfig_1000.ConfigList(3).IndataValue = EditConfig_3.CValue
-            BigConfig_1000.ConfigList(4).IndataValue = EditConfig_4.CValue
-            BigConfig_1000.ConfigList(5).IndataValue = ComboBox5.SelectedIndex
+            BigConfig_1000.ConfigList(Config_1000.市电正常延时).IndataValue = EditConfig_0.CValue
+            BigConfig_1000.ConfigList(Config_1000.市电异常延时).IndataValue = EditConfig_1.CValue
+            BigConfig_1000.ConfigList(Config_1000.市电欠压阈值).IndataValue = EditConfig_2.CValue
+            BigConfig_1000.ConfigList(Config_1000.市电过压阈值).IndataValue = EditConfig_3.CValue
+            BigConfig_1000.ConfigList(Config_1000.开关转换间隔).IndataValue = EditConfig_4.CValue
+            BigConfig_1000.ConfigList(Config_1000.市电不检测选项).IndataValue = ComboBox5.SelectedIndex
         Catch ex As Exception
             MsgBox(Me.Text & " - WriteValue() Error!", MsgBoxStyle.Information, "提示")
         End Try

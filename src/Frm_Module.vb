@@ -15,11 +15,11 @@ Public Class Frm_Module
     ' Each control's number is the Config_1000 ordinal it shows; a combo's position is the stored code.
     Private Sub ReadValue()
         Try
-            ComboBox51.SelectedIndex = BigConfig_1000.ConfigList(51).IndataValue
-            EditConfig_52.CValue = BigConfig_1000.ConfigList(52).IndataValue
+            ComboBox51.SelectedIndex = BigConfig_1000.ConfigList(Config_1000.上电模式选择).IndataValue
+            EditConfig_52.CValue = BigConfig_1000.ConfigList(Config_1000.模块地址).IndataValue
             CheckBox53.Checked = IFWriteContrPassword
-            EditConfig_53.CValue = BigConfig_1000.ConfigList(53).IndataValue
-            EditConfig_65.CValue = BigConfig_1000.ConfigList(65).IndataValue
+            EditConfig_53.CValue = BigConfig_1000.ConfigList(Config_1000.口令).IndataValue
+            EditConfig_65.CValue = BigConfig_1000.ConfigList(Config_1000.低功耗延时).IndataValue
         Catch ex As Exception
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
@@ -27,10 +27,10 @@ Public Class Frm_Module
 
     Private Sub WriteValue()
         Try
-            BigConfig_1000.ConfigList(51).IndataValue = ComboBox51.SelectedIndex
-            BigConfig_1000.ConfigList(52).IndataValue = EditConfig_52.CValue
-            BigConfig_1000.ConfigList(53).IndataValue = EditConfig_53.CValue
-            BigConfig_1000.ConfigList(65).IndataValue = EditConfig_65.CValue
+            BigConfig_1000.ConfigList(Config_1000.上电模式选择).IndataValue = ComboBox51.SelectedIndex
+            BigConfig_1000.ConfigList(Config_1000.模块地址).IndataValue = EditConfig_52.CValue
+            BigConfig_1000.ConfigList(Config_1000.口令).IndataValue = EditConfig_53.CValue
+            BigConfig_1000.ConfigList(Config_1000.低功耗延时).IndataValue = EditConfig_65.CValue
         Catch ex As Exception
             MsgBox(Me.Text & " - WriteValue() Error!", MsgBoxStyle.Information, "提示")
         End Try

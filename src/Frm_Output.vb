@@ -15,8 +15,8 @@ Public Class Frm_Output
     ' Each control's number is the Config_1000 ordinal it shows; a combo's position is the stored code.
     Private Sub ReadValue()
         Try
-            ComboBox39.SelectedIndex = BigConfig_1000.ConfigList(39).IndataValue
-            ComboBox40.SelectedIndex = BigConfig_1000.ConfigList(40).IndataValue
+            ComboBox39.SelectedIndex = BigConfig_1000.ConfigList(Config_1000.开关量输出口1设置).IndataValue
+            ComboBox40.SelectedIndex = BigConfig_1000.ConfigList(Config_1000.开关量输出口2设置).IndataValue
         Catch ex As Exception
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
@@ -24,8 +24,8 @@ Public Class Frm_Output
 
     Private Sub WriteValue()
         Try
-            BigConfig_1000.ConfigList(39).IndataValue = ComboBox39.SelectedIndex
-            BigConfig_1000.ConfigList(40).IndataValue = ComboBox40.SelectedIndex
+            BigConfig_1000.ConfigList(Config_1000.开关量输出口1设置).IndataValue = ComboBox39.SelectedIndex
+            BigConfig_1000.ConfigList(Config_1000.开关量输出口2设置).IndataValue = ComboBox40.SelectedIndex
         Catch ex As Exception
             MsgBox(Me.Text & " - WriteValue() Error!", MsgBoxStyle.Information, "提示")
         End Try

@@ -38,14 +38,14 @@ Public Class Frm_Sensor
 
             ' The combo index is stored as the table value, so the item order from AddComboItem
             ' defines the saved code.
-            ComboBox1.SelectedIndex = BigConfig_1000.ConfigList(60).IndataValue
+            ComboBox1.SelectedIndex = BigConfig_1000.ConfigList(Config_1000.水温类型).IndataValue
 
-            ComboBox3.SelectedIndex = BigConfig_1000.ConfigList(62).IndataValue
+            ComboBox3.SelectedIndex = BigConfig_1000.ConfigList(Config_1000.液位类型).IndataValue
 
-            EditConfig_12.CValue = BigConfig_1000.ConfigList(30).IndataValue
-            EditConfig_13.CValue = BigConfig_1000.ConfigList(31).IndataValue
-            EditConfig_1.CValue = BigConfig_1000.ConfigList(24).IndataValue
-            EditConfig_2.CValue = BigConfig_1000.ConfigList(25).IndataValue
+            EditConfig_12.CValue = BigConfig_1000.ConfigList(Config_1000.水温过高停机值).IndataValue
+            EditConfig_13.CValue = BigConfig_1000.ConfigList(Config_1000.液位过低警告值).IndataValue
+            EditConfig_1.CValue = BigConfig_1000.ConfigList(Config_1000.液位高停止油泵工作).IndataValue
+            EditConfig_2.CValue = BigConfig_1000.ConfigList(Config_1000.液位低燃油泵输出).IndataValue
 
         Catch ex As Exception
             MsgBox(Me.Text + " - ReadValue() Error!", vbOKOnly + vbInformation, "提示")
@@ -56,13 +56,13 @@ Public Class Frm_Sensor
         Try
 
             ' SelectedIndex is written as is, so the saved code equals the item position.
-            BigConfig_1000.ConfigList(60).IndataValue = ComboBox1.SelectedIndex
-            BigConfig_1000.ConfigList(62).IndataValue = ComboBox3.SelectedIndex
+            BigConfig_1000.ConfigList(Config_1000.水温类型).IndataValue = ComboBox1.SelectedIndex
+            BigConfig_1000.ConfigList(Config_1000.液位类型).IndataValue = ComboBox3.SelectedIndex
 
-            BigConfig_1000.ConfigList(30).IndataValue = EditConfig_12.CValue
-            BigConfig_1000.ConfigList(31).IndataValue = EditConfig_13.CValue
-            BigConfig_1000.ConfigList(24).IndataValue = EditConfig_1.CValue
-            BigConfig_1000.ConfigList(25).IndataValue = EditConfig_2.CValue
+            BigConfig_1000.ConfigList(Config_1000.水温过高停机值).IndataValue = EditConfig_12.CValue
+            BigConfig_1000.ConfigList(Config_1000.液位过低警告值).IndataValue = EditConfig_13.CValue
+            BigConfig_1000.ConfigList(Config_1000.液位高停止油泵工作).IndataValue = EditConfig_1.CValue
+            BigConfig_1000.ConfigList(Config_1000.液位低燃油泵输出).IndataValue = EditConfig_2.CValue
 
         Catch ex As Exception
             MsgBox(Me.Text + " - WriteValue() Error!", vbOKOnly + vbInformation, "提示")

@@ -15,19 +15,19 @@ Public Class Frm_Timer
     ' Each control's number is the Config_1000 ordinal it shows; a combo's position is the stored code.
     Private Sub ReadValue()
         Try
-            EditConfig_6.CValue = BigConfig_1000.ConfigList(6).IndataValue
-            EditConfig_7.CValue = BigConfig_1000.ConfigList(7).IndataValue
-            EditConfig_9.CValue = BigConfig_1000.ConfigList(9).IndataValue
-            EditConfig_10.CValue = BigConfig_1000.ConfigList(10).IndataValue
-            EditConfig_11.CValue = BigConfig_1000.ConfigList(11).IndataValue
-            EditConfig_12.CValue = BigConfig_1000.ConfigList(12).IndataValue
-            EditConfig_13.CValue = BigConfig_1000.ConfigList(13).IndataValue
-            EditConfig_14.CValue = BigConfig_1000.ConfigList(14).IndataValue
-            EditConfig_15.CValue = BigConfig_1000.ConfigList(15).IndataValue
-            EditConfig_16.CValue = BigConfig_1000.ConfigList(16).IndataValue
-            EditConfig_17.CValue = BigConfig_1000.ConfigList(17).IndataValue
-            EditConfig_18.CValue = BigConfig_1000.ConfigList(18).IndataValue
-            EditConfig_19.CValue = BigConfig_1000.ConfigList(19).IndataValue
+            EditConfig_6.CValue = BigConfig_1000.ConfigList(Config_1000.开机延时).IndataValue
+            EditConfig_7.CValue = BigConfig_1000.ConfigList(Config_1000.停机延时).IndataValue
+            EditConfig_9.CValue = BigConfig_1000.ConfigList(Config_1000.预热时间).IndataValue
+            EditConfig_10.CValue = BigConfig_1000.ConfigList(Config_1000.起动时间).IndataValue
+            EditConfig_11.CValue = BigConfig_1000.ConfigList(Config_1000.起动间隔时间).IndataValue
+            EditConfig_12.CValue = BigConfig_1000.ConfigList(Config_1000.安全运行时间).IndataValue
+            EditConfig_13.CValue = BigConfig_1000.ConfigList(Config_1000.开机怠速时间).IndataValue
+            EditConfig_14.CValue = BigConfig_1000.ConfigList(Config_1000.高速暖机时间).IndataValue
+            EditConfig_15.CValue = BigConfig_1000.ConfigList(Config_1000.高速散热时间).IndataValue
+            EditConfig_16.CValue = BigConfig_1000.ConfigList(Config_1000.停机怠速时间).IndataValue
+            EditConfig_17.CValue = BigConfig_1000.ConfigList(Config_1000.得电停机时间).IndataValue
+            EditConfig_18.CValue = BigConfig_1000.ConfigList(Config_1000.机组停稳时间).IndataValue
+            EditConfig_19.CValue = BigConfig_1000.ConfigList(Config_1000.合闸时间).IndataValue
         Catch ex As Exception
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
@@ -35,19 +35,19 @@ Public Class Frm_Timer
 
     Private Sub WriteValue()
         Try
-            BigConfig_1000.ConfigList(6).IndataValue = EditConfig_6.CValue
-            BigConfig_1000.ConfigList(7).IndataValue = EditConfig_7.CValue
-            BigConfig_1000.ConfigList(9).IndataValue = EditConfig_9.CValue
-            BigConfig_1000.ConfigList(10).IndataValue = EditConfig_10.CValue
-            BigConfig_1000.ConfigList(11).IndataValue = EditConfig_11.CValue
-            BigConfig_1000.ConfigList(12).IndataValue = EditConfig_12.CValue
-            BigConfig_1000.ConfigList(13).IndataValue = EditConfig_13.CValue
-            BigConfig_1000.ConfigList(14).IndataValue = EditConfig_14.CValue
-            BigConfig_1000.ConfigList(15).IndataValue = EditConfig_15.CValue
-            BigConfig_1000.ConfigList(16).IndataValue = EditConfig_16.CValue
-            BigConfig_1000.ConfigList(17).IndataValue = EditConfig_17.CValue
-            BigConfig_1000.ConfigList(18).IndataValue = EditConfig_18.CValue
-            BigConfig_1000.ConfigList(19).IndataValue = EditConfig_19.CValue
+            BigConfig_1000.ConfigList(Config_1000.开机延时).IndataValue = EditConfig_6.CValue
+            BigConfig_1000.ConfigList(Config_1000.停机延时).IndataValue = EditConfig_7.CValue
+            BigConfig_1000.ConfigList(Config_1000.预热时间).IndataValue = EditConfig_9.CValue
+            BigConfig_1000.ConfigList(Config_1000.起动时间).IndataValue = EditConfig_10.CValue
+            BigConfig_1000.ConfigList(Config_1000.起动间隔时间).IndataValue = EditConfig_11.CValue
+            BigConfig_1000.ConfigList(Config_1000.安全运行时间).IndataValue = EditConfig_12.CValue
+            BigConfig_1000.ConfigList(Config_1000.开机怠速时间).IndataValue = EditConfig_13.CValue
+            BigConfig_1000.ConfigList(Config_1000.高速暖机时间).IndataValue = EditConfig_14.CValue
+            BigConfig_1000.ConfigList(Config_1000.高速散热时间).IndataValue = EditConfig_15.CValue
+            BigConfig_1000.ConfigList(Config_1000.停机怠速时间).IndataValue = EditConfig_16.CValue
+            BigConfig_1000.ConfigList(Config_1000.得电停机时间).IndataValue = EditConfig_17.CValue
+            BigConfig_1000.ConfigList(Config_1000.机组停稳时间).IndataValue = EditConfig_18.CValue
+            BigConfig_1000.ConfigList(Config_1000.合闸时间).IndataValue = EditConfig_19.CValue
         Catch ex As Exception
             MsgBox(Me.Text & " - WriteValue() Error!", MsgBoxStyle.Information, "提示")
         End Try

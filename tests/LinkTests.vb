@@ -11,11 +11,11 @@ Public Class LinkTests
             dev.Holding(1000 + i) = 500 + i
         Next
         Assert.True(BigConfig_1000.ReadConfig())
-        Assert.Equal(537, BigConfig_1000.ConfigList(37).IndataValue)
-        Assert.Equal(537, BigConfig_1000.ConfigList(37).ModValue)
+        Assert.Equal(537, BigConfig_1000.ConfigList(Config_1000.过流延时).IndataValue)
+        Assert.Equal(537, BigConfig_1000.ConfigList(Config_1000.过流延时).ModValue)
         dev.Holding(1030) = 9
-        BigConfig_1000.ConfigList(37).IndataValue = 61
-        BigConfig_1000.ConfigList(53).IndataValue = 4321
+        BigConfig_1000.ConfigList(Config_1000.过流延时).IndataValue = 61
+        BigConfig_1000.ConfigList(Config_1000.口令).IndataValue = 4321
         IFWriteContrPassword = False
         Assert.True(BigConfig_1000.WriteConfig(0, 10))
         Assert.Equal(61, CInt(dev.Holding(1037)))
@@ -33,11 +33,11 @@ Public Class LinkTests
         Dim contr As New MGC120.MGC120("MGC320")
         dev.Holding(1037) = 5
         SmartGen.Common.Com_Err = True
-        BigConfig_1000.ConfigList(36).IndataValue = 99
+        BigConfig_1000.ConfigList(Config_1000.过流百分比).IndataValue = 99
         Assert.False(BigConfig_1000.ReadConfig())
         Assert.False(BigConfig_1000.WriteConfig(0, 10))
         SmartGen.Common.Com_Err = False
-        Assert.Equal(60, BigConfig_1000.ConfigList(37).IndataValue)
+        Assert.Equal(60, BigConfig_1000.ConfigList(Config_1000.过流延时).IndataValue)
         Assert.Equal(0, CInt(dev.Holding(1036)))
     End Sub
 

@@ -91,7 +91,7 @@ Public Class StartTests
         Assert.Equal(135, page.EditConfig_17.CValue)
         Assert.Equal(1, page.ComboBox1.SelectedIndex)
         Assert.Equal(170, page.EditConfig_4.CValue)
-        Assert.Equal(4321, BigConfig_1106.ConfigList(31).IndataValue)
+        Assert.Equal(4321, BigConfig_1106.ConfigList(Config_1106.油压第8个点Y).IndataValue)
         Assert.Contains(seen, Function(s) s.EndsWith(":" & Info(ParaSet.info_Text.提示)))
     End Sub
 
