@@ -13,7 +13,7 @@ Module InitValue_MGC120
     Public InitValue_Config_1106(Config_1106.总数 - 1) As UInt16 '曲线参数
 
     Public Sub SetInitvalue()
-        ' Config_1000 defaults are set by member name, so their order here does not matter. 保留66
+        ' Defaults are set by member name, so their order here does not matter. Config_1000.保留66
         ' is not set and keeps the UInt16 default of 0.
         InitValue_Config_1000(Config_1000.市电正常延时) = 10
         InitValue_Config_1000(Config_1000.市电异常延时) = 5
@@ -88,88 +88,85 @@ Module InitValue_MGC120
         InitValue_Config_1000(Config_1000.低功耗延时) = 0
 
 
-        ' From here on defaults are set by numeric index, so reordering Config_1063, Adjust or
-        ' Config_1106 silently moves each value onto another setting.
-        InitValue_Config_1063(0) = 0
-        InitValue_Config_1063(1) = 0
-        InitValue_Config_1063(2) = 0
-        InitValue_Config_1063(3) = 0
-        InitValue_Config_1063(4) = 0
-        InitValue_Config_1063(5) = 0
-        InitValue_Config_1063(6) = 0
-        InitValue_Config_1063(7) = 0
-        InitValue_Config_1063(8) = 0
-        InitValue_Config_1063(9) = 0
-        InitValue_Config_1063(10) = 0
-        InitValue_Config_1063(11) = 0
+        InitValue_Config_1063(Config_1063.保留66) = 0
+        InitValue_Config_1063(Config_1063.保留67) = 0
+        InitValue_Config_1063(Config_1063.保留68) = 0
+        InitValue_Config_1063(Config_1063.保留69) = 0
+        InitValue_Config_1063(Config_1063.保留70) = 0
+        InitValue_Config_1063(Config_1063.保留71) = 0
+        InitValue_Config_1063(Config_1063.保留72) = 0
+        InitValue_Config_1063(Config_1063.保留73) = 0
+        InitValue_Config_1063(Config_1063.保留74) = 0
+        InitValue_Config_1063(Config_1063.保留75) = 0
+        InitValue_Config_1063(Config_1063.保留76) = 0
+        InitValue_Config_1063(Config_1063.保留77) = 0
 
         '校调小于1000的是电压电流
-        InitValue_Config_2000(0) = 1000
-        InitValue_Config_2000(1) = 1000
-        InitValue_Config_2000(2) = 1000
-        InitValue_Config_2000(3) = 1000
-        InitValue_Config_2000(4) = 1000
-        InitValue_Config_2000(5) = 1000
-        InitValue_Config_2000(6) = 1000
-        InitValue_Config_2000(7) = 1000
-        InitValue_Config_2000(8) = 1000
-        InitValue_Config_2000(9) = 1000
-        InitValue_Config_2000(10) = 1000
-        InitValue_Config_2000(11) = 1000
-        InitValue_Config_2000(12) = 1000
-        InitValue_Config_2000(13) = 1000
-        InitValue_Config_2000(14) = 1000
-        ' Index 15 is 水温电阻型系数 and 17 is 液位电阻型系数. Index 18 is 电池电压系数, 20 is 功率因数系数 and 21 is 控制器型号.
-        InitValue_Config_2000(15) = 0
-        InitValue_Config_2000(16) = 0
-        InitValue_Config_2000(17) = 0
-        InitValue_Config_2000(18) = 1000
-        InitValue_Config_2000(19) = 0
-        InitValue_Config_2000(20) = 600
-        InitValue_Config_2000(21) = 10
-        InitValue_Config_2000(22) = 0
-        InitValue_Config_2000(23) = 0
-        InitValue_Config_2000(24) = 0
-        InitValue_Config_2000(25) = 0
-        InitValue_Config_2000(26) = 0
-        InitValue_Config_2000(27) = 0
+        InitValue_Config_2000(Adjust.UAB1系数) = 1000
+        InitValue_Config_2000(Adjust.UBC1系数) = 1000
+        InitValue_Config_2000(Adjust.UCA1系数) = 1000
+        InitValue_Config_2000(Adjust.UAB2系数) = 1000
+        InitValue_Config_2000(Adjust.UBC2系数) = 1000
+        InitValue_Config_2000(Adjust.UCA2系数) = 1000
+        InitValue_Config_2000(Adjust.UA1系数) = 1000
+        InitValue_Config_2000(Adjust.UB1系数) = 1000
+        InitValue_Config_2000(Adjust.UC1系数) = 1000
+        InitValue_Config_2000(Adjust.UA2系数) = 1000
+        InitValue_Config_2000(Adjust.UB2系数) = 1000
+        InitValue_Config_2000(Adjust.UC2系数) = 1000
+        InitValue_Config_2000(Adjust.IA系数) = 1000
+        InitValue_Config_2000(Adjust.IB系数) = 1000
+        InitValue_Config_2000(Adjust.IC系数) = 1000
+        InitValue_Config_2000(Adjust.水温电阻型系数) = 0
+        InitValue_Config_2000(Adjust.保留94) = 0
+        InitValue_Config_2000(Adjust.液位电阻型系数) = 0
+        InitValue_Config_2000(Adjust.电池电压系数) = 1000
+        InitValue_Config_2000(Adjust.保留97) = 0
+        InitValue_Config_2000(Adjust.功率因数系数) = 600
+        InitValue_Config_2000(Adjust.控制器型号) = 10
+        InitValue_Config_2000(Adjust.保留100) = 0
+        InitValue_Config_2000(Adjust.保留101) = 0
+        InitValue_Config_2000(Adjust.保留102) = 0
+        InitValue_Config_2000(Adjust.保留103) = 0
+        InitValue_Config_2000(Adjust.保留104) = 0
+        InitValue_Config_2000(Adjust.保留105) = 0
 
-        ' Indices 0 to 7 are the water-temperature X values (100 to 156, step 8) and 8 to 15 are
-        ' their Y values (0 to 140, step 20). X rises strictly across the eight points.
-        InitValue_Config_1106(0) = 100
-        InitValue_Config_1106(1) = 108
-        InitValue_Config_1106(2) = 116
-        InitValue_Config_1106(3) = 124
-        InitValue_Config_1106(4) = 132
-        InitValue_Config_1106(5) = 140
-        InitValue_Config_1106(6) = 148
-        InitValue_Config_1106(7) = 156
-        InitValue_Config_1106(8) = 0
-        InitValue_Config_1106(9) = 20
-        InitValue_Config_1106(10) = 40
-        InitValue_Config_1106(11) = 60
-        InitValue_Config_1106(12) = 80
-        InitValue_Config_1106(13) = 100
-        InitValue_Config_1106(14) = 120
-        InitValue_Config_1106(15) = 140
+        ' The water-temperature X values run from 100 to 156 (step 8), their Y values from 0 to
+        ' 140 (step 20). X rises strictly across the eight points.
+        InitValue_Config_1106(Config_1106.水温第1个点X) = 100
+        InitValue_Config_1106(Config_1106.水温第2个点X) = 108
+        InitValue_Config_1106(Config_1106.水温第3个点X) = 116
+        InitValue_Config_1106(Config_1106.水温第4个点X) = 124
+        InitValue_Config_1106(Config_1106.水温第5个点X) = 132
+        InitValue_Config_1106(Config_1106.水温第6个点X) = 140
+        InitValue_Config_1106(Config_1106.水温第7个点X) = 148
+        InitValue_Config_1106(Config_1106.水温第8个点X) = 156
+        InitValue_Config_1106(Config_1106.水温第1个点Y) = 0
+        InitValue_Config_1106(Config_1106.水温第2个点Y) = 20
+        InitValue_Config_1106(Config_1106.水温第3个点Y) = 40
+        InitValue_Config_1106(Config_1106.水温第4个点Y) = 60
+        InitValue_Config_1106(Config_1106.水温第5个点Y) = 80
+        InitValue_Config_1106(Config_1106.水温第6个点Y) = 100
+        InitValue_Config_1106(Config_1106.水温第7个点Y) = 120
+        InitValue_Config_1106(Config_1106.水温第8个点Y) = 140
         ' Oil-pressure X values rise from 15 to 200. The Y values repeat 0 at the first two points
         ' and 1000 at the last two.
-        InitValue_Config_1106(16) = 15
-        InitValue_Config_1106(17) = 24
-        InitValue_Config_1106(18) = 48
-        InitValue_Config_1106(19) = 88
-        InitValue_Config_1106(20) = 119
-        InitValue_Config_1106(21) = 149
-        InitValue_Config_1106(22) = 177
-        InitValue_Config_1106(23) = 200
-        InitValue_Config_1106(24) = 0
-        InitValue_Config_1106(25) = 0
-        InitValue_Config_1106(26) = 200
-        InitValue_Config_1106(27) = 400
-        InitValue_Config_1106(28) = 600
-        InitValue_Config_1106(29) = 800
-        InitValue_Config_1106(30) = 1000
-        InitValue_Config_1106(31) = 1000
+        InitValue_Config_1106(Config_1106.油压第1个点X) = 15
+        InitValue_Config_1106(Config_1106.油压第2个点X) = 24
+        InitValue_Config_1106(Config_1106.油压第3个点X) = 48
+        InitValue_Config_1106(Config_1106.油压第4个点X) = 88
+        InitValue_Config_1106(Config_1106.油压第5个点X) = 119
+        InitValue_Config_1106(Config_1106.油压第6个点X) = 149
+        InitValue_Config_1106(Config_1106.油压第7个点X) = 177
+        InitValue_Config_1106(Config_1106.油压第8个点X) = 200
+        InitValue_Config_1106(Config_1106.油压第1个点Y) = 0
+        InitValue_Config_1106(Config_1106.油压第2个点Y) = 0
+        InitValue_Config_1106(Config_1106.油压第3个点Y) = 200
+        InitValue_Config_1106(Config_1106.油压第4个点Y) = 400
+        InitValue_Config_1106(Config_1106.油压第5个点Y) = 600
+        InitValue_Config_1106(Config_1106.油压第6个点Y) = 800
+        InitValue_Config_1106(Config_1106.油压第7个点Y) = 1000
+        InitValue_Config_1106(Config_1106.油压第8个点Y) = 1000
 
 
         ' These run only after all four arrays are filled, so each block receives complete
