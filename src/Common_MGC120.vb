@@ -69,7 +69,7 @@ Module Common_MGC120
       Dim RxdData() As Byte
       Dim Num As UShort
       Dim sentlen As UShort = Nothing
-      Dim YzCodeLen As UShort
+      Dim MaxDataLeng As UShort
       Dim Num1 As UShort = 0
       Dim ReTryNum As Short = 3
       Dim StartPos As Byte = 3
@@ -82,7 +82,7 @@ ComRestrat:
       If Common.USB_Com Then
          ' Largest word count per function 3 request: 93 over USB, 120 over serial. Only function
          ' 3 is split.
-         YzCodeLen = 93
+         MaxDataLeng = 93
          ' Over USB the address byte carries a rolling sequence code 1..255 (255 wraps to 1), so
          ' the Addr argument is replaced and every chunk gets a new code.
          If Common.YzCode = &HFF Then Common.YzCode = 0
@@ -90,11 +90,11 @@ ComRestrat:
          Addr = Common.YzCode
 
       Else
-         YzCodeLen = 120
+         MaxDataLeng = 120
       End If
 
-      If DataLeng > YzCodeLen And FunNum = &H3 Then
-         Num = YzCodeLen
+      If DataLeng > MaxDataLeng And FunNum = &H3 Then
+         Num = MaxDataLeng
       Else
          Num = DataLeng
       End If
@@ -275,9 +275,9 @@ M10:
       ' Continue with the next chunk from the next offset. Example: 400 words over serial are read
       ' as 120, 120, 120 and 40 at offsets 0, 120, 240 and 360. The retry count is not reset, so
       ' three attempts cover the whole transfer.
-      If DataLeng > YzCodeLen And FunNum <> 1 And FunNum <> 5 And FunNum <> 6 Then
-         Num1 += YzCodeLen
-         DataLeng -= YzCodeLen
+      If DataLeng > MaxDataLeng And FunNum <> 1 And FunNum <> 5 And FunNum <> 6 Then
+         Num1 += MaxDataLeng
+         DataLeng -= MaxDataLeng
          ByteNum = 0
          GoTo ComRestrat
       End If
@@ -620,9 +620,9 @@ ReadWriteErr:
       Try
          LanguageHelper.SetLanguage(languageName, frm)
          ' MDI children are switched too, not only the main form.
-         For Each gh As Form In frm.MdiChildren
-            LanguageHelper.SetLanguage(languageName, gh)
-         Next gh
+         For Each child As Form In frm.MdiChildren
+            LanguageHelper.SetLanguage(languageName, child)
+         Next child
       Catch ex As Exception
          Throw ex
       End Try

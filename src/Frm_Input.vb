@@ -18,19 +18,19 @@ Public Class Frm_Input
         End If
     End Sub
 
-    Private Sub Frm_Moudle_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Input_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Closing stores the current values so edits are not lost.
         WriteValue()
     End Sub
 
-    Private Sub Frm_Moudle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_Input_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The list must be filled before ReadValue sets SelectedIndex from the table; an index
         ' outside the item count throws and only shows the error message.
         AddComboItem(ComboBox1, ParaSet.Input_C, ParaSet.Input_TW, ParaSet.Input_E)
         Linguister()
         ReadValue()
     End Sub
-    Private Sub Frm_Moudle_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+    Private Sub Frm_Input_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
 
 
     End Sub

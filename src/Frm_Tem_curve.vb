@@ -8,7 +8,7 @@ Public Class Frm_Tem_curve
     Private Tem As Boolean
     Private Base As Integer
     Private User(15) As Integer
-    Private Shown(15) As Integer
+    Private ShownValues(15) As Integer
     Private Filling As Boolean
     Private Lim() As Integer
 
@@ -40,16 +40,16 @@ Public Class Frm_Tem_curve
         If n < 0 Then Exit Sub
         Dim preset(,) As String = If(Tem, Edit_TemIn_Curve, Edit_OilIn_Curve)
         If n = 1 Then
-            Shown = User
+            ShownValues = User
         Else
-            Shown = New Integer(15) {}
+            ShownValues = New Integer(15) {}
             For i As Integer = 0 To 15
-                Shown(i) = CInt(Mid(preset(i \ 8, n), (i Mod 8) * 5 + 1, 5))
+                ShownValues(i) = CInt(Mid(preset(i \ 8, n), (i Mod 8) * 5 + 1, 5))
             Next
         End If
         Filling = True
         For i As Integer = 0 To 15
-            DataGridView1.Rows(i Mod 8).Cells(i \ 8).Value = Shown(i)
+            DataGridView1.Rows(i Mod 8).Cells(i \ 8).Value = ShownValues(i)
         Next
         Filling = False
         DataGridView1.ReadOnly = n <> 1
@@ -67,15 +67,15 @@ Public Class Frm_Tem_curve
     ''' Scales the shown points from their smallest to their largest X and Y onto the drawing.
     ''' </summary>
     Private Sub SetPoints()
-        Lim = New Integer() {Shown(0), Shown(0), Shown(8), Shown(8)}
+        Lim = New Integer() {ShownValues(0), ShownValues(0), ShownValues(8), ShownValues(8)}
         For i As Integer = 0 To 7
-            Lim(0) = Math.Min(Lim(0), Shown(i)) : Lim(1) = Math.Max(Lim(1), Shown(i))
-            Lim(2) = Math.Min(Lim(2), Shown(i + 8)) : Lim(3) = Math.Max(Lim(3), Shown(i + 8))
+            Lim(0) = Math.Min(Lim(0), ShownValues(i)) : Lim(1) = Math.Max(Lim(1), ShownValues(i))
+            Lim(2) = Math.Min(Lim(2), ShownValues(i + 8)) : Lim(3) = Math.Max(Lim(3), ShownValues(i + 8))
         Next
         Dim w As Integer = PictureBox1.ClientSize.Width - 50, h As Integer = PictureBox1.ClientSize.Height - 40
         ReDim DisCurve.Points(7)
         For i As Integer = 0 To 7
-            DisCurve.Points(i) = New Point(40 + CInt((Shown(i) - Lim(0)) * w / Math.Max(1, Lim(1) - Lim(0))), 20 + h - CInt((Shown(i + 8) - Lim(2)) * h / Math.Max(1, Lim(3) - Lim(2))))
+            DisCurve.Points(i) = New Point(40 + CInt((ShownValues(i) - Lim(0)) * w / Math.Max(1, Lim(1) - Lim(0))), 20 + h - CInt((ShownValues(i + 8) - Lim(2)) * h / Math.Max(1, Lim(3) - Lim(2))))
         Next
         PictureBox1.Invalidate()
     End Sub
