@@ -201,10 +201,7 @@ Public Class MGC120
     'Function: Save File to Local Disk
     '**************Function Code End***********************
     Public Overrides Function SaveFile(ByVal FileName As String) As Boolean
-        Dim i As Integer = 0
         Dim Save As Boolean = False
-        Dim config As Config
-        Dim config_1000 As Config, config_2000 As Config
         ' Names shorter than five characters, or not ending in ".hgm" (any case), return False
         ' with nothing written.
         If (Len(FileName) < 5) Then
@@ -235,52 +232,10 @@ Public Class MGC120
             xmlw.WriteEndElement()
             'name the tag as Config
             xmlw.WriteStartElement("Config")
-            'save the data of 1000 configuration
-            xmlw.WriteStartElement(BigConfig_1000.Name)
-            i = 0
-            For Each config_1000 In BigConfig_1000.ConfigList
-                'generate the tagname in the format <N0001 Value="Tagvalue"/>
-                i = i + 1
-                ' Entries are numbered from 1 in list order, so the second entry is written as
-                ' N0002. LoadBigConfig relies on this order, not on the names.
-                xmlw.WriteStartElement("N" & Format(i, "0000"))
-                xmlw.WriteAttributeString("Value", config_1000.IndataValue)
-                xmlw.WriteEndElement()
-
-            Next
-            xmlw.WriteEndElement()
-            xmlw.WriteStartElement(BigConfig_1063.Name)
-            i = 0
-            For Each config In BigConfig_1063.ConfigList
-                i = i + 1
-                xmlw.WriteStartElement("N" & Format(i, "0000"))
-                xmlw.WriteAttributeString("Value", config.IndataValue)
-                xmlw.WriteEndElement()
-            Next
-            xmlw.WriteEndElement()
-            'save the value of 2000 configuration
-            xmlw.WriteStartElement(BigConfig_2000.Name)
-            i = 0
-            For Each config_2000 In BigConfig_2000.ConfigList
-                i = i + 1
-                xmlw.WriteStartElement("N" & Format(i, "0000"))
-                xmlw.WriteAttributeString("Value", config_2000.IndataValue)
-                xmlw.WriteEndElement()
-            Next
-            xmlw.WriteEndElement()
-
-
-            xmlw.WriteStartElement(BigConfig_1106.Name)
-            i = 0
-            For Each config In BigConfig_1106.ConfigList
-                i = i + 1
-                xmlw.WriteStartElement("N" & Format(i, "0000"))
-                xmlw.WriteAttributeString("Value", config.IndataValue)
-                xmlw.WriteEndElement()
-            Next
-            xmlw.WriteEndElement()
-
-
+            SaveBigConfig(BigConfig_1000, xmlw)
+            SaveBigConfig(BigConfig_1063, xmlw)
+            SaveBigConfig(BigConfig_2000, xmlw)
+            SaveBigConfig(BigConfig_1106, xmlw)
             xmlw.WriteEndElement()
             xmlw.WriteEndElement()
             xmlw.Flush()
@@ -328,6 +283,20 @@ Public Class MGC120
         End Try
 
     End Function
+    Private Sub SaveBigConfig(ByVal BigCon As BigConfig, ByVal xmlw As XmlWriter)
+        Dim i As Integer = 0
+        xmlw.WriteStartElement(BigCon.Name)
+        For Each config As Config In BigCon.ConfigList
+            'generate the tagname in the format <N0001 Value="Tagvalue"/>
+            i = i + 1
+            ' Entries are numbered from 1 in list order, so the second entry is written as
+            ' N0002. LoadBigConfig relies on this order, not on the names.
+            xmlw.WriteStartElement("N" & Format(i, "0000"))
+            xmlw.WriteAttributeString("Value", config.IndataValue)
+            xmlw.WriteEndElement()
+        Next
+        xmlw.WriteEndElement()
+    End Sub
     Private Sub LoadBigConfig(ByRef BigCon As BigConfig, ByVal xmlDoc As XmlDocument)
         Dim index As Integer = 0
         Dim nodes As XmlNode = xmlDoc.SelectSingleNode("//" & BigCon.Name)
